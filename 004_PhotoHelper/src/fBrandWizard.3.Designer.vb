@@ -1,0 +1,56 @@
+Partial Class fBrandWizard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents panDrawAuthor As System.Windows.Forms.Panel
+    Friend WithEvents lbDrawAuthor As System.Windows.Forms.Label
+    Friend WithEvents picDrawAuthor As System.Windows.Forms.PictureBox
+    Friend WithEvents panDrawTitle As System.Windows.Forms.Panel
+    Friend WithEvents lbDrawTitle As System.Windows.Forms.Label
+    Friend WithEvents picDrawTitle As System.Windows.Forms.PictureBox
+    Friend WithEvents panATGlowColor As System.Windows.Forms.Panel
+    Friend WithEvents lbATGlowColor As System.Windows.Forms.Label
+    Friend WithEvents panATGlow As System.Windows.Forms.Panel
+    Friend WithEvents lbATGlow As System.Windows.Forms.Label
+    Friend WithEvents picATGlow As System.Windows.Forms.PictureBox
+    Friend WithEvents grATSize As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbATToolHelp As System.Windows.Forms.Label
+    Friend WithEvents lbATGeneralInfo As System.Windows.Forms.Label
+    Friend WithEvents picLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents picExit As System.Windows.Forms.PictureBox
+    Friend WithEvents lbDragBar As System.Windows.Forms.Label
+    Friend WithEvents optATMedium As System.Windows.Forms.RadioButton
+    Friend WithEvents optATSmall As System.Windows.Forms.RadioButton
+    Friend WithEvents optATLarge As System.Windows.Forms.RadioButton
+    Friend WithEvents optATMax As System.Windows.Forms.RadioButton
+    Friend WithEvents panCTOptions As System.Windows.Forms.Panel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txCustomText As System.Windows.Forms.TextBox
+    Friend WithEvents grCTSize As System.Windows.Forms.GroupBox
+    Friend WithEvents optCTMedium As System.Windows.Forms.RadioButton
+    Friend WithEvents optCTSmall As System.Windows.Forms.RadioButton
+    Friend WithEvents optCTLarge As System.Windows.Forms.RadioButton
+    Friend WithEvents optCTMax As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents panCTGlowColor As System.Windows.Forms.Panel
+    Friend WithEvents lbCTGlowColor As System.Windows.Forms.Label
+    Friend WithEvents panCTGlow As System.Windows.Forms.Panel
+    Friend WithEvents lbCTGlow As System.Windows.Forms.Label
+    Friend WithEvents picCTGlow As System.Windows.Forms.PictureBox
+    Friend WithEvents panCTFontColor As System.Windows.Forms.Panel
+    Friend WithEvents lbCTFontColor As System.Windows.Forms.Label
+    Friend WithEvents panCTItalic As System.Windows.Forms.Panel
+    Friend WithEvents lbCTItalic As System.Windows.Forms.Label
+    Friend WithEvents picCTItalic As System.Windows.Forms.PictureBox
+    Friend WithEvents panCTBold As System.Windows.Forms.Panel
+    Friend WithEvents lbCTBold As System.Windows.Forms.Label
+    Friend WithEvents picCTBold As System.Windows.Forms.PictureBox
+    Friend WithEvents cmbCTFont As System.Windows.Forms.ComboBox
+    Friend WithEvents panImgOptions As System.Windows.Forms.Panel
+    Friend WithEvents grImgSize As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbImgToolHelp As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents picImgOverlayFile As System.Windows.Forms.PictureBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+End Class

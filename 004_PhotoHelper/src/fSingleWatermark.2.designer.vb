@@ -1,0 +1,55 @@
+Partial Class fSingleWatermark
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents lbLocation As System.Windows.Forms.Label
+    Friend WithEvents panGlowColor As System.Windows.Forms.Panel
+    Friend WithEvents lbGlowColor As System.Windows.Forms.Label
+    Friend WithEvents panFontColor As System.Windows.Forms.Panel
+    Friend WithEvents lbFontColor As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents trackOpacity As System.Windows.Forms.TrackBar
+    Friend WithEvents picSLarg As System.Windows.Forms.PictureBox
+    Friend WithEvents lbSMedium As System.Windows.Forms.Label
+    Friend WithEvents lbSLarge As System.Windows.Forms.Label
+    Friend WithEvents lbSMax As System.Windows.Forms.Label
+    Friend WithEvents picSMedium As System.Windows.Forms.PictureBox
+    Friend WithEvents picSMax As System.Windows.Forms.PictureBox
+    Friend WithEvents lbSSmall As System.Windows.Forms.Label
+    Friend WithEvents picSSmall As System.Windows.Forms.PictureBox
+    Friend WithEvents picFontSelect As System.Windows.Forms.PictureBox
+    Friend WithEvents lbFont As System.Windows.Forms.Label
+    Friend WithEvents txCustomText As System.Windows.Forms.TextBox
+    Friend WithEvents picUseGlow As System.Windows.Forms.PictureBox
+    Friend WithEvents lbUseGlow As System.Windows.Forms.Label
+    Friend WithEvents picGetGraphFile As System.Windows.Forms.PictureBox
+    Friend WithEvents lbUseBitmap As System.Windows.Forms.Label
+    Friend WithEvents txGrPath As System.Windows.Forms.TextBox
+    Friend WithEvents picClose As System.Windows.Forms.PictureBox
+    Friend WithEvents picLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents lbDragBar As System.Windows.Forms.Label
+    Friend WithEvents sbarStripSWMark As System.Windows.Forms.StatusStrip
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbPreview As System.Windows.Forms.Label
+    Friend WithEvents panPhoto As System.Windows.Forms.Panel
+    Friend WithEvents picPhoto As System.Windows.Forms.PictureBox
+    Friend WithEvents picFullScreen As System.Windows.Forms.PictureBox
+    Friend WithEvents picCancel As System.Windows.Forms.PictureBox
+    Friend WithEvents picSave As System.Windows.Forms.PictureBox
+    Friend WithEvents picTL As System.Windows.Forms.PictureBox
+    Friend WithEvents picTC As System.Windows.Forms.PictureBox
+    Friend WithEvents picTR As System.Windows.Forms.PictureBox
+    Friend WithEvents picMR As System.Windows.Forms.PictureBox
+    Friend WithEvents picMC As System.Windows.Forms.PictureBox
+    Friend WithEvents picML As System.Windows.Forms.PictureBox
+    Friend WithEvents picBR As System.Windows.Forms.PictureBox
+    Friend WithEvents picBC As System.Windows.Forms.PictureBox
+    Friend WithEvents picBL As System.Windows.Forms.PictureBox
+    Friend WithEvents picRefreshCText As System.Windows.Forms.PictureBox
+    Friend WithEvents lbSelectedOpacity As System.Windows.Forms.Label
+    Friend WithEvents picUseBitmap As System.Windows.Forms.PictureBox
+    Friend WithEvents ttipSingleWatermark As System.Windows.Forms.ToolTip
+    Friend WithEvents picWMTextWizard As System.Windows.Forms.PictureBox
+    Friend WithEvents picHelpWMark As System.Windows.Forms.PictureBox
+    Friend WithEvents cmnuCText As System.Windows.Forms.ContextMenuStrip
+End Class
