@@ -19,7 +19,7 @@ Public Class commLib
     ''' carry its dot. Past 999 the suffix grows to four digits, and after 10000 the search stops
     ''' with an exception. The name is only checked, not reserved.
     ''' </summary>
-    Public Shared Function NextFileName(ByVal sFolder As String, ByVal sBaseName As String, ByVal sExt As String, ByVal iStartSuffix As Integer) As String
+    Public Shared Function NextFileName(ByVal sFolder As String, ByVal sBaseName As String, ByVal sExt As String, Optional ByVal iStartSuffix As Integer = 0) As String
         Try
             Dim i As Integer, sTest As String
             sTest = ""

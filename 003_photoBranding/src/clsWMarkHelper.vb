@@ -19,7 +19,7 @@ Public Class clsWMarkHelper
             If Not System.IO.Path.GetFileName(sSourcePath).StartsWith("~phPROC") Then
                 ' not the working photo file - make one here
                 sWorkingPath = _
-                    CommonLibrary.modCommon.NextFileName(System.IO.Path.GetTempPath(), "~PHM", ".jpg", 0).Replace("\\", "\")
+                    helperClasses.commLib.NextFileName(System.IO.Path.GetTempPath(), "~PHM", ".jpg", 0).Replace("\\", "\")
                 System.IO.File.Copy(sSourcePath, sWorkingPath)
 
             Else

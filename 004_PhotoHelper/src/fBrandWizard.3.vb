@@ -75,6 +75,13 @@ Partial Public Class fBrandWizard
             bDrag = False
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbDragBar.MouseDown
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+        End If
+    End Sub
 
     ''' <summary>
     ''' Shared by the exit and refresh icons. The icon grows from 34 to 38 pixels while hovered and
@@ -114,7 +121,7 @@ Partial Public Class fBrandWizard
             Dim fsPreviewBase As System.IO.FileStream
             ' Collapses doubled backslashes that joining the temp path with the file name can
             ' produce.
-            Dim pSourceTitledFile As String = NextFileName(System.IO.Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
+            Dim pSourceTitledFile As String = helperClasses.commLib.NextFileName(System.IO.Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
             System.IO.File.Copy(sBaseSource, pSourceTitledFile)
             Dim overlayImage As Bitmap = photoHelper.ProcessingInfo.GetOverlayImage
             ' Placement and scaled size come from the overlay's own pixel size and the copied

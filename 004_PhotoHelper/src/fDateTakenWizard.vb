@@ -169,6 +169,13 @@ Public Class fDateTakenWizard
             bDrag = False
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+        End If
+    End Sub
 
     ''' <summary>
     ''' The image grows from 34 to 38 pixels high on hover and returns on leave.

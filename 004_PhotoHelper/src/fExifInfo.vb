@@ -255,6 +255,13 @@ Public Class fExifInfo
             Me.Opacity = 1
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+        End If
+    End Sub
 
     Private Sub lstExifProps_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstExifProps.SelectedIndexChanged
 
@@ -296,13 +303,13 @@ Public Class fExifInfo
     ''' caller instead.
     ''' </summary>
     Private Function LoadInfo() As Boolean
-        Dim sTmpFile As String = CommonLibrary.NextFileName(System.IO.Path.GetTempPath, "~PHM", ".jpg", 0).Replace("\\", "\")
-        Dim fs As IO.FileStream
+        Dim sTmpFile As String = helperClasses.commLib.NextFileName(System.IO.Path.GetTempPath, "~PHM", ".jpg", 0).Replace("\\", "\")
+        Dim fs As System.IO.FileStream
         ' Only the temporary copy is ever opened here; the file at sImgPath is just copied.
-        IO.File.Copy(sImgPath, sTmpFile)
+        System.IO.File.Copy(sImgPath, sTmpFile)
         Try
             Dim bmp As Bitmap
-            fs = IO.File.Open(sTmpFile, IO.FileMode.Open, IO.FileAccess.Read)
+            fs = System.IO.File.Open(sTmpFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             bmp = Image.FromStream(fs, False, False)
             Dim oExifData As ExifPropertyCollection
             ' GetExifData must run before fs is closed, because a GDI+ image made by

@@ -1,5 +1,5 @@
 Imports System.IO
-Imports CommonLibrary.modCommon
+Imports helperClasses.commLib
 
 Public Class fFullScreen
 

@@ -82,6 +82,14 @@ Partial Public Class fNewTitleSetup
             Me.Opacity = 1
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+            FadeOut(0.8)
+        End If
+    End Sub
 
     Private Sub FadeOut(ByVal sngOpacity As Single)
         Try

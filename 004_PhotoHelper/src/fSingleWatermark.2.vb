@@ -93,6 +93,14 @@ Partial Public Class fSingleWatermark
             Me.Opacity = 1
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbDragBar.MouseDown
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+            FadeOut(0.8)
+        End If
+    End Sub
 
     ''' <summary>
     ''' On a 32-bit OS this sets full opacity and does no fade. Otherwise the loop busy-waits on the

@@ -86,6 +86,14 @@ Public Class fTakenDateSet
             Opacity = 1
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+            FadeOut(0.8)
+        End If
+    End Sub
 
     ''' <summary>
     ''' Lowers Opacity in steps of 0.001 down to sngOpacity, or sets it there once 600 ms have

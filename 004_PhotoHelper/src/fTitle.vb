@@ -31,6 +31,13 @@ Public Class fTitle
             bDrag = False
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbDragBar.MouseDown
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+        End If
+    End Sub
 
     Private Sub picExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picExit.MouseEnter
         Try

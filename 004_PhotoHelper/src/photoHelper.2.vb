@@ -115,6 +115,13 @@ Partial Public Class photoHelper
             bDrag = False
         End Try
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbDragBar.MouseDown
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+        End If
+    End Sub
     Private Sub photoHelper_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             FileScanner.CancelScan = True
@@ -211,7 +218,7 @@ Partial Public Class photoHelper
                                 co.GetType.ToString = oDateTimePicker.GetType.ToString Then
                                 ' Most controls lose 1.25 pt (e.g. 9.75 becomes 8.5). Buttons lose
                                 ' 2 pt.
-                                co.Font = New Font(co.Font.Name, co.Font.Size - 1.25, co.Font.Style)
+                                co.Font = New Font(co.Font.Name, co.Font.Size - 1.25F, co.Font.Style)
                             ElseIf co.GetType.ToString = oButton.GetType.ToString Then
                                 co.Font = New Font(co.Font.Name, co.Font.Size - 2, co.Font.Style)
                             End If

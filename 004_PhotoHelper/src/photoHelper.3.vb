@@ -7,8 +7,6 @@ Imports CommonLibrary
 Partial Public Class photoHelper
     Inherits System.Windows.Forms.Form
 
-    Private iReselect As Integer
-    Friend Property ProcessingInfo As clsProcessingInfo
 
     ''' <summary>
     ''' Timer tick that polls the scanner and EXIF threads. The timer stays off while this runs and
@@ -344,7 +342,6 @@ Partial Public Class photoHelper
 #End Region
 
 #Region "ListView Sort Code"
-    Private bAllowSort As Boolean
     Private Sub lstFiles_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstFiles.ColumnClick
 
         Try

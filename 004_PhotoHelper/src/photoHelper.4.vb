@@ -7,7 +7,6 @@ Imports System.Drawing.Imaging
 Partial Public Class photoHelper
     Inherits System.Windows.Forms.Form
 
-    Friend Property ProcessingInfo As clsProcessingInfo
 
 #Region "Procedures"
 
@@ -195,7 +194,7 @@ Partial Public Class photoHelper
             Application.DoEvents()
             ' GetTempPath ends with a backslash, so any doubled separator in the generated name is
             ' collapsed.
-            Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+            Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
             ' File.Copy without overwrite throws if the name already exists, so the generated name
             ' must be unused.
             File.Copy(sPath, tFile)
@@ -438,13 +437,13 @@ Partial Public Class photoHelper
             sName = tItem.Name
             If File.Exists(sName) Then
                 'create backup
-                BackupFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                BackupFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 ' Both copies use names from NextFileName, and File.Copy here does not overwrite.
                 File.Copy(sName, BackupFile)
                 If File.Exists(sName) AndAlso File.Exists(BackupFile) Then
                     'make sure the copy operation has been successful
-                    Dim sMD51 = CommonLibrary.modCommon.MD5HashFile(sName)
-                    Dim sMD52 = CommonLibrary.modCommon.MD5HashFile(BackupFile)
+                    Dim sMD51 = helperClasses.commLib.MD5HashFile(sName)
+                    Dim sMD52 = helperClasses.commLib.MD5HashFile(BackupFile)
                     ' Equal hashes of the original and the copy are taken as a good backup.
                     If sMD51 = sMD52 Then
                         'copy successful
@@ -459,7 +458,7 @@ Partial Public Class photoHelper
                 End If
 
                 'the operation
-                Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 ' The job reads from this copy and writes to sName, so its source is never the
                 ' file being overwritten.
                 File.Copy(sName, tFile)
@@ -518,12 +517,12 @@ Partial Public Class photoHelper
             sName = tItem.Name
             If File.Exists(sName) Then
                 'create backup
-                BackupFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                BackupFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, BackupFile)
                 If File.Exists(sName) AndAlso File.Exists(BackupFile) Then
                     'make sure the copy operation has been successful
-                    Dim sMD51 = CommonLibrary.modCommon.MD5HashFile(sName)
-                    Dim sMD52 = CommonLibrary.modCommon.MD5HashFile(BackupFile)
+                    Dim sMD51 = helperClasses.commLib.MD5HashFile(sName)
+                    Dim sMD52 = helperClasses.commLib.MD5HashFile(BackupFile)
                     If sMD51 = sMD52 Then
                         'copy successful
                         bBackupMade = True
@@ -535,7 +534,7 @@ Partial Public Class photoHelper
                 End If
 
                 'the operation
-                Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, tFile)
                 'get rid of the pic so the file won't be locked
                 Try
@@ -589,12 +588,12 @@ Partial Public Class photoHelper
             sName = tItme.Name
             If File.Exists(sName) Then
                 'create backup
-                BackupFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                BackupFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, BackupFile)
                 If File.Exists(sName) AndAlso File.Exists(BackupFile) Then
                     'make sure the copy operation has been successful
-                    Dim sMD51 = CommonLibrary.modCommon.MD5HashFile(sName)
-                    Dim sMD52 = CommonLibrary.modCommon.MD5HashFile(BackupFile)
+                    Dim sMD51 = helperClasses.commLib.MD5HashFile(sName)
+                    Dim sMD52 = helperClasses.commLib.MD5HashFile(BackupFile)
                     If sMD51 = sMD52 Then
                         'copy successful
                         bBackupMade = True
@@ -606,7 +605,7 @@ Partial Public Class photoHelper
                 End If
 
                 'the operation
-                Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, tFile)
                 'get rid of the pic so the file won't be locked
                 Try
@@ -660,12 +659,12 @@ Partial Public Class photoHelper
             sName = tItme.Name
             If File.Exists(sName) Then
                 'create backup
-                BackupFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                BackupFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, BackupFile)
                 If File.Exists(sName) AndAlso File.Exists(BackupFile) Then
                     'make sure the copy operation has been successful
-                    Dim sMD51 = CommonLibrary.modCommon.MD5HashFile(sName)
-                    Dim sMD52 = CommonLibrary.modCommon.MD5HashFile(BackupFile)
+                    Dim sMD51 = helperClasses.commLib.MD5HashFile(sName)
+                    Dim sMD52 = helperClasses.commLib.MD5HashFile(BackupFile)
                     If sMD51 = sMD52 Then
                         'copy successful
                         bBackupMade = True
@@ -677,7 +676,7 @@ Partial Public Class photoHelper
                 End If
 
                 'run job
-                Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, tFile)
                 ' The new date is read once for this file.
                 Dim tDt As DateTime = Me.ProcessingInfo.NewDate()
@@ -715,12 +714,12 @@ Partial Public Class photoHelper
             sName = tItme.Name
             If File.Exists(sName) Then
                 'create backup
-                BackupFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                BackupFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, BackupFile)
                 If File.Exists(sName) AndAlso File.Exists(BackupFile) Then
                     'make sure the copy operation has been successful
-                    Dim sMD51 = CommonLibrary.modCommon.MD5HashFile(sName)
-                    Dim sMD52 = CommonLibrary.modCommon.MD5HashFile(BackupFile)
+                    Dim sMD51 = helperClasses.commLib.MD5HashFile(sName)
+                    Dim sMD52 = helperClasses.commLib.MD5HashFile(BackupFile)
                     If sMD51 = sMD52 Then
                         'copy successful
                         bBackupMade = True
@@ -732,7 +731,7 @@ Partial Public Class photoHelper
                 End If
 
                 'run job
-                Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, tFile)
                 Dim tDt As DateTime = Me.ProcessingInfo.NewDate()
                 If EXIF_Helper.clsEXIFHelper.SetTitleDescription(tFile, sName, True, Me.ProcessingInfo.NewTitle(), Me.ProcessingInfo.NewDescription) Then
@@ -779,12 +778,12 @@ Partial Public Class photoHelper
             sName = tItme.Name
             If File.Exists(sName) Then
                 'create backup
-                BackupFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                BackupFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, BackupFile)
                 If File.Exists(sName) AndAlso File.Exists(BackupFile) Then
                     'make sure the copy operation has been successful
-                    Dim sMD51 = CommonLibrary.modCommon.MD5HashFile(sName)
-                    Dim sMD52 = CommonLibrary.modCommon.MD5HashFile(BackupFile)
+                    Dim sMD51 = helperClasses.commLib.MD5HashFile(sName)
+                    Dim sMD52 = helperClasses.commLib.MD5HashFile(BackupFile)
                     If sMD51 = sMD52 Then
                         'copy successful
                         bBackupMade = True
@@ -796,7 +795,7 @@ Partial Public Class photoHelper
                 End If
 
                 'run job
-                Dim tFile = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
+                Dim tFile = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg").Replace("\\", "\")
                 File.Copy(sName, tFile)
                 If EXIF_Helper.clsEXIFHelper.SetAuthor(tFile, sName, True, Me.ProcessingInfo.EnteredAuthor) Then
                     'make sure everything is consistant

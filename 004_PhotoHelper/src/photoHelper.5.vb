@@ -22,7 +22,7 @@ Partial Public Class photoHelper
 
             ' GetTempPath already ends in a separator, and any doubled separator in the name is
             ' collapsed to one.
-            Dim sTempFile As String = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
+            Dim sTempFile As String = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
             File.Copy(tItem.Name, sTempFile)
 
             Dim bmOverlay As Bitmap = ProcessingInfo.GetOverlayImage()
@@ -131,7 +131,7 @@ Partial Public Class photoHelper
             Dim ImageHeight As Integer = 0
             Dim OverlayWidth As Integer = 0
 
-            Dim sTempFile As String = CommonLibrary.modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
+            Dim sTempFile As String = helperClasses.commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
             ' The dimensions are read from a throwaway copy, which is deleted as soon as the size
             ' is known. A failed delete is ignored.
             File.Copy(tImgPath, sTempFile)

@@ -430,12 +430,12 @@ Partial Public Class photoHelper
                     tEP.Value = sPropValue
             End Select
             Dim sTempFo, sTemp2Fo As String
-            sTempFo = modCommon.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSourcePath), 0).Replace("\\", "\")
+            sTempFo = commLib.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSourcePath), 0).Replace("\\", "\")
             File.Copy(sSourcePath, sTempFo)
             If Not File.Exists(sTempFo) Then
                 Return False
             End If
-            sTemp2Fo = modCommon.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSourcePath), 0).Replace("\\", "\")
+            sTemp2Fo = commLib.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSourcePath), 0).Replace("\\", "\")
             ExifWriter.AddExifData(sTempFo, sTemp2Fo, tEP)
             If Not File.Exists(sTemp2Fo) Then
                 Return False
@@ -458,7 +458,7 @@ Partial Public Class photoHelper
     Friend Function SaveEXIFProperty(ByVal sSourcePath As String, ByVal tExifProp As ExifProperty) As Boolean
         Dim bResult As Boolean = False
         Dim sTemp2Fo As String
-        sTemp2Fo = modCommon.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSourcePath), 0).Replace("\\", "\")
+        sTemp2Fo = commLib.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSourcePath), 0).Replace("\\", "\")
         Try
             ExifWriter.AddExifData(sSourcePath, sTemp2Fo, tExifProp)
             If Not File.Exists(sTemp2Fo) Then
@@ -481,7 +481,7 @@ Partial Public Class photoHelper
             Dim fs As FileStream
             Dim bm As Bitmap
             Dim sTempSource As String
-            sTempSource = modCommon.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSource), 0).Replace("\\", "\")
+            sTempSource = commLib.NextFileName(Path.GetTempPath, "~PHM", Path.GetExtension(sSource), 0).Replace("\\", "\")
             File.Copy(sSource, sTempSource)
             If Not File.Exists(sTempSource) Then
                 Return False
@@ -576,7 +576,7 @@ Partial Public Class photoHelper
                 ' The type check is reached only when ValidateFile returns True. ValidateFile
                 ' itself throws for invalid paths and user cancellation, and those messages end up
                 ' in the status bar.
-                If (Me.ValidateFile(sSource)) AndAlso (exifBasicInfo.GetImageType(sSource) <> ImageType.EXIF20X) Then
+                If (Me.ValidateFile(sSource)) AndAlso (exifBasicInfo.GetImageType(sSource) <> exifBasicInfo.IMAGE_JPG) Then
                     Throw New ArgumentException("This Image Type Is Not Supported (2509)")
                 End If
                 Dim tDialog As New fCustomMsg
@@ -592,7 +592,7 @@ Partial Public Class photoHelper
                     tDialog.Dispose()
                     ' The scrubber reads the temporary copy and writes the cleaned image back over
                     ' the source path.
-                    Dim sTemp As String = modCommon.NextFileName(Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
+                    Dim sTemp As String = commLib.NextFileName(Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
                     File.Copy(sSource, sTemp)
                     If Not File.Exists(sTemp) Then
                         Throw New ApplicationException("Application Failed To Create Temporary Storage (2523)")

@@ -55,6 +55,13 @@ Public Class wmTextWizard
         End Try
 
     End Sub
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            bDrag = True
+            pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+            pntFStart = Me.Location
+        End If
+    End Sub
 
     Private Sub wmTextWizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
