@@ -183,8 +183,8 @@ Public Class fTakenDateSet
 
             SynchFormToOpt()
 
-            ' Year 1700 is the cutoff for treating a date as set. This runs after SynchFormToOpt,
-            ' so NewTakenDate still reflects the pickers' earlier value until the next sync.
+            ' Year 1700 is the cutoff for treating a date as set. Moving the pickers syncs
+            ' NewTakenDate again through their ValueChanged handler.
             If tExifOpt.TDateLastUsedNew.Year > 1700 Then
                 dtpicCameraDate.Value = tExifOpt.TDateLastUsedNew
                 dtpicCameraTime.Value = tExifOpt.TDateLastUsedNew
@@ -258,7 +258,7 @@ Public Class fTakenDateSet
                 End If
 
                 If .TDateSelectNew Then
-                    .NewTakenDate = dtpicCameraTime.Value
+                    .NewTakenDate = dtpicCameraDate.Value.Date.Add(dtpicCameraTime.Value.TimeOfDay)
                 ElseIf .UseFileDate Then
                     If tExifExtInfo.FileDate.Year > 1700 Then
                         .NewTakenDate = tExifExtInfo.FileDate
@@ -519,6 +519,19 @@ Public Class fTakenDateSet
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' The date comes from the date picker and the time of day from the time picker.
+    ''' </summary>
+    Private Sub dtpicCamera_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpicCameraDate.ValueChanged, dtpicCameraTime.ValueChanged
+        Try
+            If Not bSusspendSynch Then
+                SynchFormToOpt()
+            End If
+        Catch ex As Exception
+            'do nothing
+        End Try
+    End Sub
 
     Private Sub cmbDays_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDays.TextChanged
         Try

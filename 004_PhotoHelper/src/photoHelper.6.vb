@@ -76,7 +76,7 @@ Partial Public Class photoHelper
             tPict.Image = My.Resources.bntPicDate30MOver
             If (Me.lstFiles.SelectedItems.Count = 1) Then
                 tLItem = Me.lstFiles.SelectedItems(0)
-                ValidateFile(tLItem.Name)
+                If ValidateFile(tLItem.Name) Then
                 Me.picDateTaken.Image = My.Resources.bntPicDate30
                 Dim tTakenDateSetup As New fTakenDateSet
                 AdjustFonts(tTakenDateSetup)
@@ -97,7 +97,7 @@ Partial Public Class photoHelper
                     ' new date.
                     If tTakenDateSetup.tExifOpt.NewTakenDate.Year > 1 Then
                         tInfo = CType(Me.picPhoto.Tag, clsExtendedInfo)
-                        If Me.SaveEXIFAsciiProperty(tInfo.FullPath, 36867, CStr(tTakenDateSetup.tExifOpt.NewTakenDate)) Then
+                        If Me.SaveEXIFAsciiProperty(tInfo.FullPath, 36867, clsEXIFHelper.FormatDateToEXIF(tTakenDateSetup.tExifOpt.NewTakenDate)) Then
                             Me.ConfigOptions.EXIFOptions = CType(tTakenDateSetup.tExifOpt.Clone, clsEXIFOptions)
                             Me.ConfigOptions.EXIFOptions.TDateLastUsedNew = tTakenDateSetup.tExifOpt.NewTakenDate
                             Me.SynchPicSelection(True)
@@ -107,6 +107,7 @@ Partial Public Class photoHelper
                 End If
                 Me.Opacity = 1
                 Me.Cursor = Cursors.Default
+                End If
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default
@@ -576,7 +577,8 @@ Partial Public Class photoHelper
                 ' The type check is reached only when ValidateFile returns True. ValidateFile
                 ' itself throws for invalid paths and user cancellation, and those messages end up
                 ' in the status bar.
-                If (Me.ValidateFile(sSource)) AndAlso (exifBasicInfo.GetImageType(sSource) <> exifBasicInfo.IMAGE_JPG) Then
+                If Not Me.ValidateFile(sSource) Then Exit Sub
+                If exifBasicInfo.GetImageType(sSource) <> exifBasicInfo.IMAGE_JPG Then
                     Throw New ArgumentException("This Image Type Is Not Supported (2509)")
                 End If
                 Dim tDialog As New fCustomMsg

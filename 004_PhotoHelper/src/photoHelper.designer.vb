@@ -681,7 +681,7 @@ Partial Class photoHelper
         Me.lbFlashUsed.Location = New System.Drawing.Point(790, 210)
         Me.lbFlashUsed.Margin = New System.Windows.Forms.Padding(4, 1, 4, 0)
         Me.lbFlashUsed.Name = "lbFlashUsed"
-        Me.lbFlashUsed.Size = New System.Drawing.Size(2, 16)
+        Me.lbFlashUsed.Size = New System.Drawing.Size(202, 16)
         Me.lbFlashUsed.TabIndex = 87
         '
         'lbLightSource
