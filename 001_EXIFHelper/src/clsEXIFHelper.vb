@@ -311,11 +311,17 @@ Public Class clsEXIFHelper
     End Function
 
     ' Writes bJpeg to sTarget with the Exif APP1 segment of bExifFrom put in (when given), then sets cTags:
-    ' String as ASCII, UShort as SHORT, UInteger as LONG; IDs from 0x8000 go to the Exif sub-IFD
+    ' String as ASCII, UShort as SHORT, UInteger as LONG; IDs from 0x8000 go to the Exif sub-IFD.
+    ' TagLib# reads the tags; they are rendered little-endian here, because TagLib# saves a JPEG's Exif
+    ' big-endian and libgdiplus hands PropertyItem values over in the file's byte order.
     Private Shared Function WriteJPEG(ByVal sTarget As String, ByVal bJpeg As Byte(), ByVal bExifFrom As Byte(), ByVal cTags As Dictionary(Of Integer, Object)) As Boolean
-        If bExifFrom IsNot Nothing Then bJpeg = InsertSegment(bJpeg, GetExifSegment(bExifFrom))
+        If bExifFrom IsNot Nothing AndAlso FindExif(bExifFrom) >= 0 Then
+            Dim iPos As Integer = FindExif(bExifFrom)
+            bJpeg = PutExif(bJpeg, bExifFrom.Skip(iPos).Take(SegmentLength(bExifFrom, iPos)).ToArray)
+        End If
         File.WriteAllBytes(sTarget, bJpeg)
         If cTags.Count = 0 Then Return True
+        Dim bTiff As Byte()
         Using oFile As TagLib.Image.File = CType(TagLib.File.Create(sTarget, "image/jpeg", TagLib.ReadStyle.None), TagLib.Image.File)
             Dim oTag As TagLib.IFD.IFDTag = CType(oFile.GetTag(TagLib.TagTypes.TiffIFD, True), TagLib.IFD.IFDTag)
             For Each kvTag As KeyValuePair(Of Integer, Object) In cTags
@@ -329,36 +335,40 @@ Public Class clsEXIFHelper
                     oIFD.SetEntry(0, New TagLib.IFD.Entries.StringIFDEntry(uID, CStr(kvTag.Value)))
                 End If
             Next
-            oFile.Save()
+            bTiff = New TagLib.IFD.IFDRenderer(False, oTag.Structure, 8).Render().Data
         End Using
+        Dim iLength As Integer = 2 + 6 + 8 + bTiff.Length
+        If iLength > &HFFFF Then Return False
+        Dim bHeader As Byte() = {&HFF, &HE1, CByte(iLength >> 8), CByte(iLength And &HFF), &H45, &H78, &H69, &H66, 0, 0, &H49, &H49, &H2A, 0, 8, 0, 0, 0}
+        File.WriteAllBytes(sTarget, PutExif(bJpeg, bHeader.Concat(bTiff).ToArray))
         Return True
     End Function
 
-    ' The Exif APP1 segment (marker, length and data) of a JPEG, or Nothing when it has none
-    Private Shared Function GetExifSegment(ByVal bJpeg As Byte()) As Byte()
+    ' The position of a JPEG's Exif APP1 segment, -1 when it has none
+    Private Shared Function FindExif(ByVal bJpeg As Byte()) As Integer
         Dim iPos As Integer = 2
         Do While iPos + 10 <= bJpeg.Length AndAlso bJpeg(iPos) = &HFF AndAlso bJpeg(iPos + 1) <> &HDA
-            Dim iLength As Integer = bJpeg(iPos + 2) * 256 + bJpeg(iPos + 3)
-            If bJpeg(iPos + 1) = &HE1 AndAlso System.Text.Encoding.ASCII.GetString(bJpeg, iPos + 4, 6) = "Exif" & ChrW(0) & ChrW(0) Then
-                Dim bSegment(iLength + 1) As Byte
-                Array.Copy(bJpeg, iPos, bSegment, 0, iLength + 2)
-                Return bSegment
-            End If
-            iPos += iLength + 2
+            If bJpeg(iPos + 1) = &HE1 AndAlso System.Text.Encoding.ASCII.GetString(bJpeg, iPos + 4, 6) = "Exif" & ChrW(0) & ChrW(0) Then Return iPos
+            iPos += SegmentLength(bJpeg, iPos)
         Loop
-        Return Nothing
+        Return -1
     End Function
 
-    ' Puts bSegment after the SOI marker (and after a JFIF APP0 segment) of bJpeg
-    Private Shared Function InsertSegment(ByVal bJpeg As Byte(), ByVal bSegment As Byte()) As Byte()
-        If bSegment Is Nothing Then Return bJpeg
-        Dim iPos As Integer = 2
-        If bJpeg(2) = &HFF AndAlso bJpeg(3) = &HE0 Then iPos += 2 + bJpeg(4) * 256 + bJpeg(5)
-        Dim bOut(bJpeg.Length + bSegment.Length - 1) As Byte
-        Array.Copy(bJpeg, bOut, iPos)
-        Array.Copy(bSegment, 0, bOut, iPos, bSegment.Length)
-        Array.Copy(bJpeg, iPos, bOut, iPos + bSegment.Length, bJpeg.Length - iPos)
-        Return bOut
+    ' A segment's length with its marker
+    Private Shared Function SegmentLength(ByVal bJpeg As Byte(), ByVal iPos As Integer) As Integer
+        Return 2 + bJpeg(iPos + 2) * 256 + bJpeg(iPos + 3)
+    End Function
+
+    ' bJpeg with its Exif segment replaced by bSegment; put after SOI (and a JFIF APP0) when it had none
+    Private Shared Function PutExif(ByVal bJpeg As Byte(), ByVal bSegment As Byte()) As Byte()
+        Dim iPos As Integer = FindExif(bJpeg)
+        Dim iOld As Integer = 0
+        If iPos >= 0 Then
+            iOld = SegmentLength(bJpeg, iPos)
+        Else
+            iPos = If(bJpeg(2) = &HFF AndAlso bJpeg(3) = &HE0, 2 + SegmentLength(bJpeg, 2), 2)
+        End If
+        Return bJpeg.Take(iPos).Concat(bSegment).Concat(bJpeg.Skip(iPos + iOld)).ToArray
     End Function
 
 #End Region
