@@ -315,7 +315,8 @@ Public Class clsExtendedInfo
                     LastModifiedDate = fInfo.LastWriteTime
                     Dim bs As IO.FileStream = IO.File.Open(FullPath, IO.FileMode.Open, IO.FileAccess.Read)
                     Dim bmpImage As Bitmap
-                    bmpImage = Image.FromStream(bs, False, False)
+                    ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
+                    bmpImage = Image.FromFile(bs.Name)
                     ImageHeight = bmpImage.Height
                     ImageWidth = bmpImage.Width
                     If bmpImage.Width = 0 OrElse bmpImage.Height = 0 Then

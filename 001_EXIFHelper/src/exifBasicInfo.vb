@@ -267,7 +267,8 @@ Imports System.Runtime.Serialization.Formatters.Binary
                         ImageType() = IMAGE_TIF OrElse ImageType() = IMAGE_GIF OrElse ImageType() = IMAGE_WMF Then
                         Dim bs As IO.FileStream = IO.File.Open(FullPath, IO.FileMode.Open, IO.FileAccess.Read)
                         Dim bmpImage As Bitmap
-                        bmpImage = Image.FromStream(bs, False, False)
+                        ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
+                        bmpImage = Image.FromFile(bs.Name)
                         If bmpImage.Width = 0 OrElse bmpImage.Height = 0 Then
                             PhysicalOrientation = -1
                         Else
@@ -298,7 +299,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
                     FileCreateDate = fInfo.CreationTime
                     Dim bs As IO.FileStream = IO.File.Open(FullPath, IO.FileMode.Open, IO.FileAccess.Read)
                     Dim bmpImage As Bitmap
-                    bmpImage = Image.FromStream(bs, False, False)
+                    bmpImage = Image.FromFile(bs.Name)
                     If bmpImage.Width = 0 OrElse bmpImage.Height = 0 Then
                         PhysicalOrientation = -1
                     Else

@@ -492,7 +492,8 @@ Public Class photoHelper
             ' reads from it lazily. Passing False for validateImageData skips checking the image
             ' data when it loads.
             fs = IO.File.Open(sPath, IO.FileMode.Open, IO.FileAccess.Read)
-            tPic = DirectCast(Image.FromStream(fs, False, False), Bitmap)
+            ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
+            tPic = DirectCast(Image.FromFile(fs.Name), Bitmap)
 
             shOrientation = clsEXIFHelper.PictureOrientation(tPic)
             Me.TakenDate = clsEXIFHelper.PictureTakenDate(tPic)

@@ -29,7 +29,8 @@ Public Class clsWMarkHelper
             ' read pixel data from it on demand.
             fs = File.Open(sWorkingPath, FileMode.Open, FileAccess.Read)
 
-            oBitmap = System.Drawing.Bitmap.FromStream(fs)
+            ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
+            oBitmap = System.Drawing.Bitmap.FromFile(fs.Name)
             ' A clone is passed, so drawing on oBitmap later does not change the image handed over
             ' here. The original path is passed, not the working copy.
             tExif = New EXIF_Helper.clsExtendedInfo(oBitmap.Clone, sSourcePath)

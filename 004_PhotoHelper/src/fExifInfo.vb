@@ -310,7 +310,8 @@ Public Class fExifInfo
         Try
             Dim bmp As Bitmap
             fs = System.IO.File.Open(sTmpFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            bmp = Image.FromStream(fs, False, False)
+            ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
+            bmp = Image.FromFile(fs.Name)
             Dim oExifData As ExifPropertyCollection
             ' GetExifData must run before fs is closed, because a GDI+ image made by
             ' Image.FromStream needs its stream to stay open for its lifetime.
