@@ -274,9 +274,11 @@ Partial Public Class fNewTitleSetup
                             sNewTitle &= " " & oFileInfo.TakenDate.ToString("MMMM")
                         End If
                         If .TitleUseDay = True Then
-                            ' Two-digit day with no comma. This text, not the preview label, is
-                            ' what is stored in NewTitle.
-                            sNewTitle &= " " & oFileInfo.TakenDate.ToString("dd")
+                            ' The day as the preview shows it, with a comma when the year follows.
+                            sNewTitle &= " " & oFileInfo.TakenDate.Day.ToString
+                            If .TitleUseYear = True Then
+                                sNewTitle &= ","
+                            End If
                         End If
                         If .TitleUseYear = True Then
                             sNewTitle &= " " & oFileInfo.TakenDate.ToString("yyyy")
@@ -287,7 +289,10 @@ Partial Public Class fNewTitleSetup
                                 sNewTitle &= " " & oFileInfo.FileDate.ToString("MMMM")
                             End If
                             If .TitleUseDay = True Then
-                                sNewTitle &= " " & oFileInfo.FileDate.ToString("dd")
+                                sNewTitle &= " " & oFileInfo.FileDate.Day.ToString
+                                If .TitleUseYear = True Then
+                                    sNewTitle &= ","
+                                End If
                             End If
                             If .TitleUseYear = True Then
                                 sNewTitle &= " " & oFileInfo.FileDate.ToString("yyyy")
@@ -504,8 +509,7 @@ Partial Public Class fNewTitleSetup
                         End If
                         If .TitleUseDay = True Then
                             ' The preview writes the day without padding and adds a comma when the
-                            ' year follows, for example "Trip May 3, 2013". picSave builds "Trip
-                            ' May 03 2013" from the "dd" format.
+                            ' year follows, for example "Trip May 3, 2013", as picSave does.
                             sTmp &= " " & oFileInfo.TakenDate.Day.ToString
                             If .TitleUseYear = True Then
                                 sTmp &= ","
