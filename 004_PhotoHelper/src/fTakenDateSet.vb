@@ -217,6 +217,7 @@ Public Class fTakenDateSet
                 End If
 
                 If tExifExtInfo.FileDate.Year > 1700 Then
+                    lbCurrentFDate.Text = "(" & tExifExtInfo.FileDate.ToString & ")"
                     lbUseFileDate.Enabled = True
                     lbUseFileDate.ForeColor = Color.WhiteSmoke
                     picUseFileDate.Enabled = True
