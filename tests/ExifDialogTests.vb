@@ -92,11 +92,14 @@ Public Class ExifDialogTests
     <Fact> Public Sub SetTakenDateFromTheFileDateAndFromTheOffsetCalculator()
         Open()
         Dim dtFile As Date = CType(f.picPhoto.Tag, clsExtendedInfo).FileDate
+        Dim sFileDateShown As String = ""
         WhenShown(Of fTakenDateSet)(Sub(d)
                                         MainWindow.Raise(d.lbUseFileDate)
+                                        sFileDateShown = d.lbCurrentFDate.Text
                                         MainWindow.Raise(d.picSave)
                                     End Sub)
         MainWindow.Raise(f.picDateTaken)
+        Assert.Equal("(" & dtFile.ToString & ")", sFileDateShown)
         Assert.Equal(dtFile.AddTicks(-(dtFile.Ticks Mod TimeSpan.TicksPerSecond)), TakenDate())
         ' The camera's clock ran 1 day 1:29:45 behind real time: the shift is filled from the
         ' calculator and added to the photo's current date, here the file date just saved
