@@ -18,15 +18,18 @@ Public Class ExifDialogTests
     Private ReadOnly lOldTemps As New List(Of String)(Directory.GetFiles(Path.GetTempPath(), "~PHM*"))
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If f IsNot Nothing Then MainWindow.Raise(f.picExit)  ' also clears the ~PHelp display copies
-        Application.DoEvents()
-        For Each sFile As String In Directory.GetFiles(Path.GetTempPath(), "~PHM*").Except(lOldTemps)
-            File.Delete(sFile)
-        Next
-        If sDir IsNot Nothing Then
-            File.SetAttributes(sPhoto, FileAttributes.Normal)
-            Directory.Delete(sDir, True)
-        End If
+        Try
+            If f IsNot Nothing Then MainWindow.Raise(f.picExit)  ' also clears the ~PHelp display copies
+            Application.DoEvents()
+        Finally
+            For Each sFile As String In Directory.GetFiles(Path.GetTempPath(), "~PHM*").Except(lOldTemps)
+                File.Delete(sFile)
+            Next
+            If sDir IsNot Nothing Then
+                File.SetAttributes(sPhoto, FileAttributes.Normal)
+                Directory.Delete(sDir, True)
+            End If
+        End Try
     End Sub
 
     ''' <summary>The main window showing a folder with a copy of landscape.jpg, its row selected.</summary>
