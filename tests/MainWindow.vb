@@ -48,4 +48,52 @@ Friend Module MainWindow
         oCtl.GetType.GetMethod("On" & sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
             .Invoke(oCtl, {If(e, EventArgs.Empty)})
     End Sub
+
+    ''' <summary>Enters the folder in the window's folder box as a user does and waits until the scan and the
+    ''' Exif worker have listed iCount photos.</summary>
+    Friend Function ShowFolder(ByVal f As photoHelper, ByVal sDir As String, ByVal iCount As Integer) As ListView
+        Dim lst As ListView = Ctl(Of ListView)(f, "lstFiles")
+        Ctl(Of TextBox)(f, "txPath").Text = sDir
+        If Not Pump(Function() lst.Items.Count = iCount) Then Throw New TimeoutException("The list has " & lst.Items.Count & " rows")
+        Return lst
+    End Function
+
+    ''' <summary>Selects the photo's row as a click does and waits until the resynch timer has shown it.</summary>
+    Friend Function SelectPhoto(ByVal f As photoHelper, ByVal sPath As String) As ListViewItem
+        Dim oItem As ListViewItem = Ctl(Of ListView)(f, "lstFiles").Items(sPath)
+        oItem.Selected = True
+        Dim picPhoto As PictureBox = Ctl(Of PictureBox)(f, "picPhoto")
+        If Not Pump(Function() TypeOf picPhoto.Tag Is EXIF_Helper.clsExtendedInfo AndAlso
+                        CType(picPhoto.Tag, EXIF_Helper.clsExtendedInfo).FullPath = sPath) Then Throw New TimeoutException(sPath & " not shown")
+        Return oItem
+    End Function
+
+    Private exDialog As Exception
+
+    ''' <summary>
+    ''' Runs oAction on the dialog of type T once a handler has shown it (modally): the test acts as
+    ''' the user there. A failure closes the dialog and is thrown again by DialogsDone.
+    ''' </summary>
+    Friend Sub WhenShown(Of T As Form)(ByVal oAction As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim oDlg As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                 If oDlg Is Nothing Then Return
+                                 tmr.Dispose()
+                                 Try
+                                     oAction(oDlg)
+                                 Catch ex As Exception
+                                     exDialog = If(exDialog, ex)
+                                     oDlg.Close()
+                                 End Try
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>Throws the first failure of a WhenShown action since the last call.</summary>
+    Friend Sub DialogsDone()
+        Dim ex As Exception = exDialog
+        exDialog = Nothing
+        If ex IsNot Nothing Then Throw New Exception("In a dialog: " & ex.Message, ex)
+    End Sub
 End Module
