@@ -37,14 +37,15 @@ Public Class ExifViewEditTests
         Dim dicRows As Dictionary(Of String, String) = Nothing
         Dim sTaken As String = ""
         MainWindow.WhenShown(Of fExifInfo)(Sub(oInfo)
-                                    dicRows = Rows(oInfo)
-                                    sTaken = oInfo.lbTakenDate.Text
-                                    MainWindow.Raise(oInfo.picClose)
-                                End Sub)
+                                               dicRows = Rows(oInfo)
+                                               sTaken = oInfo.lbTakenDate.Text
+                                               MainWindow.Raise(oInfo.picClose)
+                                           End Sub)
         MainWindow.Raise(MainWindow.Ctl(Of PictureBox)(f, "picExifInfo"))
         MainWindow.DialogsDone()
         Assert.Equal("PHOTO TAKEN ON:  2013:05:03 14:22:10", sTaken)
         Assert.Equal("Canon", dicRows("Make"))
+        Assert.Equal("Canon EOS 500D", dicRows("Model"))
         Assert.Equal("1", dicRows("Orientation"))
         Assert.Equal("Jane Doe", dicRows("Artist"))
         Assert.Equal("Harbour at dusk", dicRows("Image Description"))
