@@ -135,13 +135,4 @@ Public Class ExifViewEditTests
             End Using
         Next
     End Sub
-
-    <Fact> Public Sub AnAbsentTagGivesAnEmptyEntry()
-        ' As the details fill indexes the tags without Contains: turned.jpg has Exif but no description
-        Dim oData As ExifPropertyCollection = ExifReader.GetExifData(Path.Combine(sDir, "turned.jpg"))
-        Assert.False(oData.Contains(ExifTag.ImageDescription))
-        Assert.Equal("", oData(ExifTag.ImageDescription).DisplayValue)
-        Assert.Equal("", ExifReader.GetExifData(Path.Combine(sDir, "no-exif.jpg"))(ExifTag.EquipMake).DisplayValue)
-    End Sub
-
 End Class

@@ -172,7 +172,7 @@ Public Class clsEXIFHelper
     Public Shared Function PictureDimensions(ByVal img As Image) As Size
         Dim lWidth As Long = GetNumber(img, &HA002)
         Dim lHeight As Long = GetNumber(img, &HA003)
-        If lWidth < 0 OrElse lHeight < 0 Then Return Size.Empty
+        If lWidth < 0 OrElse lHeight < 0 OrElse lWidth > Integer.MaxValue OrElse lHeight > Integer.MaxValue Then Return Size.Empty
         Return New Size(CInt(lWidth), CInt(lHeight))
     End Function
 
