@@ -148,8 +148,8 @@ Partial Public Class photoHelper
 
     ''' <summary>
     ''' Toggles the photo panel between landscape and portrait, using Top = 50 as the state. The two
-    ''' branches must keep different Top values or the toggle stops switching. The picture box is
-    ''' not resized here.
+    ''' branches must keep different Top values or the toggle stops switching. The picture box
+    ''' stays 20 px smaller than the panel, as in SetPicPanel.
     ''' </summary>
     Private Sub panPhoto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles panPhoto.Click
         Try
@@ -167,6 +167,7 @@ Partial Public Class photoHelper
                     .Height = 360
                     .BackgroundImage = My.Resources.PhotoPanelPortrait
                 End If
+                Me.picPhoto.Size = New Size(.Width - 20, .Height - 20)
             End With
 
         Catch ex As Exception
