@@ -202,9 +202,8 @@ Partial Public Class photoHelper
 
 
                 PicStream = File.Open(tFile, FileMode.Open, FileAccess.Read)
-                ' Image data validation and embedded colour management are turned off here, so the
-                ' decode does less work up front.
-                bmpSized = Bitmap.FromStream(PicStream, False, False)
+                ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
+                bmpSized = Bitmap.FromFile(PicStream.Name)
                 Dim iNum = bmpSized.PropertyIdList.Count
                 ' A square image is not wider than it is tall, so it gets the portrait layout.
                 If bmpSized.Width > bmpSized.Height Then
