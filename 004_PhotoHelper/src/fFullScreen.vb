@@ -84,6 +84,8 @@ Public Class fFullScreen
 
 				Dim rectWorkingArea As System.Drawing.Rectangle
 				rectWorkingArea = Screen.FromControl(Me).WorkingArea
+				' The frame is placed in a window of the working area's size; a smaller window would shift it when maximized.
+				Me.Bounds = rectWorkingArea
 
 				Me.panComposite.Height = rectWorkingArea.Height - 20
 
