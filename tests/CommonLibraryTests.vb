@@ -20,9 +20,10 @@ Public Class CommonLibraryTests
             For Each bSubs In {False, True}
                 Dim cCalls As New List(Of List(Of String))
                 Dim cFolders As New List(Of String)
+                Dim bCanceledSeen As Boolean = False
                 Dim oScan As New clsDirScan(sRoot, "*.jpg;*.JPEG", bSubs,
                                             Sub(cList, bCanceled)
-                                                Assert.False(bCanceled)
+                                                bCanceledSeen = bCanceledSeen Or bCanceled
                                                 cCalls.Add(cList)
                                             End Sub,
                                             Function(iCount, sFolder)
@@ -32,6 +33,7 @@ Public Class CommonLibraryTests
                 oScan.GetFiles()
                 Dim cExpected As New List(Of String) From {"a.jpg", "B.JPG", "c.jpeg"}
                 If bSubs Then cExpected.Add(IO.Path.Combine("sub", "d.JpG"))
+                Assert.False(bCanceledSeen)
                 Assert.Equal(1, cCalls.Count)
                 Assert.Equal(cExpected.Select(Function(s) IO.Path.Combine(sRoot, s)).OrderBy(Function(s) s),
                              cCalls(0).OrderBy(Function(s) s))
@@ -47,11 +49,13 @@ Public Class CommonLibraryTests
         Try
             Dim iCompleted As Integer = 0
             Dim iFolders As Integer = 0
+            Dim bCanceledSeen As Boolean = False
+            Dim cListSeen As List(Of String) = Nothing
             Dim oScan As New clsDirScan(sRoot, "*.jpg", True,
                                         Sub(cList, bCanceled)
                                             iCompleted += 1
-                                            Assert.True(bCanceled)
-                                            Assert.NotNull(cList)
+                                            bCanceledSeen = bCanceled
+                                            cListSeen = cList
                                         End Sub,
                                         Function(iCount, sFolder)
                                             iFolders += 1
@@ -59,6 +63,8 @@ Public Class CommonLibraryTests
                                         End Function)
             oScan.GetFiles()
             Assert.Equal(1, iCompleted)
+            Assert.True(bCanceledSeen)
+            Assert.NotNull(cListSeen)
             Assert.Equal(1, iFolders)
         Finally
             IO.Directory.Delete(sRoot, True)

@@ -32,7 +32,7 @@ Public Class ExifViewEditTests
     End Function
 
     <Fact> Public Sub ViewAllExifListsEveryTag()
-        MainWindow.ShowFolder(f, sDir, 3)
+        MainWindow.ShowFolder(f, sDir, 4)
         MainWindow.SelectPhoto(f, Path.Combine(sDir, "landscape.jpg"))
         Dim dicRows As Dictionary(Of String, String) = Nothing
         Dim sTaken As String = ""
@@ -71,7 +71,7 @@ Public Class ExifViewEditTests
 
     <Fact> Public Sub EditingATagWritesItAndCancelLeavesTheFileAlone()
         Dim sPath As String = Path.Combine(sDir, "landscape.jpg")
-        MainWindow.ShowFolder(f, sDir, 3)
+        MainWindow.ShowFolder(f, sDir, 4)
         MainWindow.SelectPhoto(f, sPath)
         Dim dicRows As Dictionary(Of String, String) = Nothing
         Dim byBeforeCancel() As Byte = Nothing

@@ -12,7 +12,7 @@ Public Class SelectedPhotoTests
 
     Private ReadOnly sDir As String = MainWindow.PhotoFolder()
     Private ReadOnly f As photoHelper = MainWindow.Start()
-    Private ReadOnly lst As ListView = MainWindow.ShowFolder(f, sDir, 3)
+    Private ReadOnly lst As ListView = MainWindow.ShowFolder(f, sDir, 4)
 
     Public Sub Dispose() Implements IDisposable.Dispose
         f.Close()
@@ -48,6 +48,14 @@ Public Class SelectedPhotoTests
         Assert.Equal("Normal", Text("lbContrast"))
         Assert.Equal("Auto", Text("lbWhiteBalance"))
         Assert.Equal("Harbour at dusk", Text("lbDescription"))
+    End Sub
+
+    <Fact> Public Sub ABigEndianPhotosNumbersReadInItsByteOrder()
+        SelectRow("bigend.jpg")
+        Assert.Equal("RIGHT - TOP", Text("lbCameraPosition"))
+        Assert.Equal("ISO-200", Text("lbISO"))
+        Assert.Equal("1/125s", Text("lbShutter"))
+        Assert.Equal("640 x 480", Text("lbExifDimensions"))
     End Sub
 
     <Fact> Public Sub APhotoWithoutExifShowsOnlyItsSize()

@@ -17,14 +17,21 @@ Public Class WatermarkTests
     Private f As photoHelper
 
     <Fact> Public Sub ATextWatermarkIsStampedInTheChosenCornerAndTheExifKept()
-        Dim bGlowOff As Boolean, sFont As String = Nothing, iPreview As Integer
+        Dim bGlowOff As Boolean, sFont As String = Nothing, iPreview As Integer, bHoverKept As Boolean, clrFont As Color
         Answer(New Action(Of fCustomMsg)(Sub(m) MainWindow.Raise(m.picOK)),
                New Action(Of fSingleWatermark)(Sub(w)
                                                    w.txCustomText.Text = "WATERMARK"
-                                                   ' what the font and colour dialogs' handlers store after OK
+                                                   ' what the font dialog's handler stores after OK
                                                    w.WatermarkOptions.fntFont = New Font("DejaVu Serif", 10, FontStyle.Bold)
-                                                   w.WatermarkOptions.FontColor = Color.Red
                                                    w.WatermarkOptions.GlowColor = Color.White
+                                                   ' the pointer on FONT COLOR: its hover border re-creates the label, which sends MouseLeave
+                                                   Cursor.Position = w.lbFontColor.PointToScreen(New Point(5, 5))
+                                                   MainWindow.Raise(w.lbFontColor, "MouseEnter")
+                                                   MainWindow.Raise(w.lbFontColor, "MouseLeave")
+                                                   bHoverKept = w.lbFontColor.BorderStyle = BorderStyle.Fixed3D
+                                                   Cursor.Position = Point.Empty
+                                                   MainWindow.Raise(w.lbFontColor)
+                                                   clrFont = w.WatermarkOptions.FontColor
                                                    MainWindow.Raise(w.picUseGlow)
                                                    bGlowOff = Not w.WatermarkOptions.UseGlow
                                                    MainWindow.Raise(w.picUseGlow)
@@ -33,8 +40,17 @@ Public Class WatermarkTests
                                                    sFont = w.lbFont.Text
                                                    iPreview = Changed(w.picPhoto.Image, New Rectangle(0, 0, 160, 40))
                                                    MainWindow.Raise(w.picSave)
-                                               End Sub))
+                                               End Sub),
+               New Action(Of Form)(Sub(c)
+                                       ' Mono's colour dialog: the first base colour, then OK
+                                       Dim oSwatch As Control = c.Controls.Cast(Of Control).Single(Function(x) x.GetType.Name = "BaseColorControl") _
+                                           .Controls.Cast(Of Control).Where(Function(x) x.GetType.Name = "SmallColorControl").OrderBy(Function(x) x.Top).ThenBy(Function(x) x.Left).First
+                                       MainWindow.Raise(oSwatch)
+                                       c.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                   End Sub))
         MainWindow.Raise(MainWindow.Ctl(Of PictureBox)(Selected("landscape.jpg"), "picBranding"))
+        Assert.True(bHoverKept)
+        Assert.Equal(Color.FromArgb(255, 128, 128), clrFont)
         Assert.True(bGlowOff)
         Assert.StartsWith("DejaVu Serif Bold", sFont)
         Assert.True(iPreview > 100)
@@ -200,7 +216,8 @@ Public Class WatermarkTests
 
     ''' <summary>
     ''' Answers the modal dialogs as they open, in order: each step runs once on the first open
-    ''' form of its type (a step may open the next dialog). Any dialog still open after 30 s is
+    ''' form of its type, a step for Form on a Windows Forms common dialog (a step may open the next
+    ''' dialog). Any dialog still open after 30 s is
     ''' cancelled, so a failing test does not hang.
     ''' </summary>
     Private Sub Answer(ParamArray aSteps() As [Delegate])
@@ -215,7 +232,8 @@ Public Class WatermarkTests
                                        Return
                                    End If
                                    Dim tType As Type = aSteps(iStep).GetType.GetGenericArguments()(0)
-                                   Dim oForm = fModal().FirstOrDefault(Function(x) x.GetType Is tType)
+                                   Dim oForm = fModal().FirstOrDefault(Function(x) x.GetType Is tType OrElse
+                                                                           (tType Is GetType(Form) AndAlso x.GetType.Assembly Is tType.Assembly))
                                    If iNext <> iStep OrElse oForm Is Nothing Then Return
                                    t.Dispose()
                                    iNext += 1

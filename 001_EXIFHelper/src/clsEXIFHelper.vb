@@ -36,14 +36,28 @@ Public Class clsEXIFHelper
         Return System.Text.Encoding.UTF8.GetString(oProp.Value).Trim(ChrW(0), " "c)
     End Function
 
+    ' libgdiplus hands the values over in the file's byte order (Windows GDI+ always little-endian):
+    ' ResolutionUnit (1 to 3) with its first byte 0 and its second not tells a big-endian ("MM") file
+    Private Shared Function IsBigEndian(ByVal img As Image) As Boolean
+        Dim oProp As PropertyItem = GetProperty(img, &H128)
+        Return oProp IsNot Nothing AndAlso oProp.Value.Length >= 2 AndAlso oProp.Value(0) = 0 AndAlso oProp.Value(1) <> 0
+    End Function
+
+    ' The iSize bytes at iPos of the property's value, little-endian for BitConverter
+    Private Shared Function Part(ByVal img As Image, ByVal oProp As PropertyItem, ByVal iPos As Integer, ByVal iSize As Integer) As Byte()
+        Dim bPart As Byte() = oProp.Value.Skip(iPos).Take(iSize).ToArray
+        If IsBigEndian(img) Then Array.Reverse(bPart)
+        Return bPart
+    End Function
+
     ' SHORT, LONG or SLONG value; -1 when absent
     Private Shared Function GetNumber(ByVal img As Image, ByVal iID As Integer) As Long
         Dim oProp As PropertyItem = GetProperty(img, iID)
         If oProp Is Nothing Then Return -1
         Select Case oProp.Type
-            Case 3 : Return BitConverter.ToUInt16(oProp.Value, 0)
-            Case 4 : Return BitConverter.ToUInt32(oProp.Value, 0)
-            Case 9 : Return BitConverter.ToInt32(oProp.Value, 0)
+            Case 3 : Return BitConverter.ToUInt16(Part(img, oProp, 0, 2), 0)
+            Case 4 : Return BitConverter.ToUInt32(Part(img, oProp, 0, 4), 0)
+            Case 9 : Return BitConverter.ToInt32(Part(img, oProp, 0, 4), 0)
             Case 1 : Return oProp.Value(0)
         End Select
         Return -1
@@ -53,10 +67,10 @@ Public Class clsEXIFHelper
     Private Shared Function GetRational(ByVal img As Image, ByVal iID As Integer) As Double
         Dim oProp As PropertyItem = GetProperty(img, iID)
         If oProp Is Nothing OrElse oProp.Value.Length < 8 Then Return -1
-        Dim dDen As Double = BitConverter.ToUInt32(oProp.Value, 4)
+        Dim dDen As Double = BitConverter.ToUInt32(Part(img, oProp, 4, 4), 0)
         If dDen = 0 Then Return -1
-        If oProp.Type = 10 Then Return BitConverter.ToInt32(oProp.Value, 0) / BitConverter.ToInt32(oProp.Value, 4)
-        Return BitConverter.ToUInt32(oProp.Value, 0) / dDen
+        If oProp.Type = 10 Then Return BitConverter.ToInt32(Part(img, oProp, 0, 4), 0) / BitConverter.ToInt32(Part(img, oProp, 4, 4), 0)
+        Return BitConverter.ToUInt32(Part(img, oProp, 0, 4), 0) / dDen
     End Function
 
     Private Shared Function FormatNumber(ByVal dValue As Double, ByVal sUnit As String) As String
@@ -142,7 +156,7 @@ Public Class clsEXIFHelper
     Public Shared Function FlashMode(ByVal img As Image) As BitArray
         Dim oProp As PropertyItem = GetProperty(img, &H9209)
         If oProp Is Nothing Then Return Nothing
-        Return New BitArray(oProp.Value)
+        Return New BitArray(Part(img, oProp, 0, 2))
     End Function
 
     Private Shared Function ValueName(ByVal img As Image, ByVal iID As Integer, ByVal cNames As Dictionary(Of Long, String)) As String
@@ -217,7 +231,7 @@ Public Class clsEXIFHelper
             If oProp Is Nothing OrElse cTable Is Nothing OrElse cTable.Count = 0 Then Return 100
             Dim iSum As Integer = 0
             For iPos As Integer = 0 To oProp.Value.Length - 2 Step 2
-                iSum += BitConverter.ToUInt16(oProp.Value, iPos)
+                iSum += BitConverter.ToUInt16(Part(img, oProp, iPos, 2), 0)
             Next
             Return cTable.OrderBy(Function(kv) Math.Abs(kv.Key - iSum)).First.Value
         Catch ex As Exception

@@ -488,9 +488,6 @@ Public Class photoHelper
         Dim tPic As Bitmap = Nothing
         Try
 
-            ' The stream has to stay open while the bitmap is in use, because Image.FromStream
-            ' reads from it lazily. Passing False for validateImageData skips checking the image
-            ' data when it loads.
             fs = IO.File.Open(sPath, IO.FileMode.Open, IO.FileAccess.Read)
             ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
             tPic = DirectCast(Image.FromFile(fs.Name), Bitmap)
@@ -522,7 +519,6 @@ Public Class photoHelper
             Me.WhiteBalance = clsEXIFHelper.WhiteBalance(tPic)
             Me.PictureDescription = clsEXIFHelper.PictureDescription(tPic)
 
-            ' The bitmap is disposed before the stream it depends on.
             tPic.Dispose()
             tPic = Nothing
             fs.Close()

@@ -313,8 +313,6 @@ Public Class fExifInfo
             ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
             bmp = Image.FromFile(fs.Name)
             Dim oExifData As ExifPropertyCollection
-            ' GetExifData must run before fs is closed, because a GDI+ image made by
-            ' Image.FromStream needs its stream to stay open for its lifetime.
             oExifData = ExifReader.GetExifData(bmp)
             fs.Close()
             fs.Dispose()

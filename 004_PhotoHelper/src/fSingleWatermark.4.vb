@@ -167,6 +167,9 @@ Partial Public Class fSingleWatermark
     Private Sub lbFontColor_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbFontColor.MouseLeave, lbGlowColor.MouseLeave
         Try
             Dim myLabel As Label = sender
+            ' A new border re-creates the label's window (under Mono), which sends MouseLeave while the
+            ' pointer is still over it: the border stays, or Enter and Leave would follow for ever.
+            If myLabel.ClientRectangle.Contains(myLabel.PointToClient(Control.MousePosition)) Then Exit Sub
             myLabel.BorderStyle = Windows.Forms.BorderStyle.None
 
         Catch ex As Exception

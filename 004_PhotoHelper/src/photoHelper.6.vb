@@ -77,36 +77,36 @@ Partial Public Class photoHelper
             If (Me.lstFiles.SelectedItems.Count = 1) Then
                 tLItem = Me.lstFiles.SelectedItems(0)
                 If ValidateFile(tLItem.Name) Then
-                Me.picDateTaken.Image = My.Resources.bntPicDate30
-                Dim tTakenDateSetup As New fTakenDateSet
-                AdjustFonts(tTakenDateSetup)
-                tTakenDateSetup.StartPosition = FormStartPosition.CenterParent
-                tTakenDateSetup.tExifExtInfo = CType(Me.picPhoto.Tag, clsExtendedInfo)
-                ' The dialog edits a clone, so cancelling leaves ConfigOptions untouched. Only a
-                ' successful save copies the edited options back.
-                tTakenDateSetup.tExifOpt = CType(Me.ConfigOptions.EXIFOptions.Clone, clsEXIFOptions)
-                ' The main form is dimmed while a modal dialog is open. Every exit path, including
-                ' the Catch, restores full opacity and the default cursor.
-                Me.Opacity = 0.9
-                tPict.Image = My.Resources.bntPicDate30
-                If tTakenDateSetup.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Me.Cursor = Cursors.WaitCursor
-                    Me.Opacity = 0.5
-                    Dim tInfo As clsExtendedInfo
-                    ' An unset Date has Year 1, so this skips the save when the dialog returned no
-                    ' new date.
-                    If tTakenDateSetup.tExifOpt.NewTakenDate.Year > 1 Then
-                        tInfo = CType(Me.picPhoto.Tag, clsExtendedInfo)
-                        If Me.SaveEXIFAsciiProperty(tInfo.FullPath, 36867, clsEXIFHelper.FormatDateToEXIF(tTakenDateSetup.tExifOpt.NewTakenDate)) Then
-                            Me.ConfigOptions.EXIFOptions = CType(tTakenDateSetup.tExifOpt.Clone, clsEXIFOptions)
-                            Me.ConfigOptions.EXIFOptions.TDateLastUsedNew = tTakenDateSetup.tExifOpt.NewTakenDate
-                            Me.SynchPicSelection(True)
+                    Me.picDateTaken.Image = My.Resources.bntPicDate30
+                    Dim tTakenDateSetup As New fTakenDateSet
+                    AdjustFonts(tTakenDateSetup)
+                    tTakenDateSetup.StartPosition = FormStartPosition.CenterParent
+                    tTakenDateSetup.tExifExtInfo = CType(Me.picPhoto.Tag, clsExtendedInfo)
+                    ' The dialog edits a clone, so cancelling leaves ConfigOptions untouched. Only a
+                    ' successful save copies the edited options back.
+                    tTakenDateSetup.tExifOpt = CType(Me.ConfigOptions.EXIFOptions.Clone, clsEXIFOptions)
+                    ' The main form is dimmed while a modal dialog is open. Every exit path, including
+                    ' the Catch, restores full opacity and the default cursor.
+                    Me.Opacity = 0.9
+                    tPict.Image = My.Resources.bntPicDate30
+                    If tTakenDateSetup.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        Me.Cursor = Cursors.WaitCursor
+                        Me.Opacity = 0.5
+                        Dim tInfo As clsExtendedInfo
+                        ' An unset Date has Year 1, so this skips the save when the dialog returned no
+                        ' new date.
+                        If tTakenDateSetup.tExifOpt.NewTakenDate.Year > 1 Then
+                            tInfo = CType(Me.picPhoto.Tag, clsExtendedInfo)
+                            If Me.SaveEXIFAsciiProperty(tInfo.FullPath, 36867, clsEXIFHelper.FormatDateToEXIF(tTakenDateSetup.tExifOpt.NewTakenDate)) Then
+                                Me.ConfigOptions.EXIFOptions = CType(tTakenDateSetup.tExifOpt.Clone, clsEXIFOptions)
+                                Me.ConfigOptions.EXIFOptions.TDateLastUsedNew = tTakenDateSetup.tExifOpt.NewTakenDate
+                                Me.SynchPicSelection(True)
+                            End If
                         End If
-                    End If
 
-                End If
-                Me.Opacity = 1
-                Me.Cursor = Cursors.Default
+                    End If
+                    Me.Opacity = 1
+                    Me.Cursor = Cursors.Default
                 End If
             End If
         Catch ex As Exception

@@ -30,11 +30,12 @@ Namespace Exif.IO
         End Function
 
         ''' <summary>
-        ''' Reads the image's entries, taking them as little-endian (the image does not tell its
-        ''' file's byte order); the image stays open.
+        ''' Reads the image's entries in the byte order that its ResolutionUnit (1 to 3) shows:
+        ''' first byte 0 and second not is big-endian. The image stays open.
         ''' </summary>
         Public Shared Function GetExifData(ByVal img As Image) As ExifPropertyCollection
-            Return ReadItems(img, False)
+            Dim oUnit As PropertyItem = img.PropertyItems.FirstOrDefault(Function(p) p.Id = &H128)
+            Return ReadItems(img, oUnit IsNot Nothing AndAlso oUnit.Value.Length >= 2 AndAlso oUnit.Value(0) = 0 AndAlso oUnit.Value(1) <> 0)
         End Function
 
         Private Shared Function ReadItems(ByVal img As Image, ByVal bBigEndian As Boolean) As ExifPropertyCollection
