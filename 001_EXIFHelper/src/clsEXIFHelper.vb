@@ -43,11 +43,15 @@ Public Class clsEXIFHelper
         Return oProp IsNot Nothing AndAlso oProp.Value.Length >= 2 AndAlso oProp.Value(0) = 0 AndAlso oProp.Value(1) <> 0
     End Function
 
-    ' The iSize bytes at iPos of the property's value, little-endian for BitConverter
-    Private Shared Function Part(ByVal img As Image, ByVal oProp As PropertyItem, ByVal iPos As Integer, ByVal iSize As Integer) As Byte()
-        Dim bPart As Byte() = oProp.Value.Skip(iPos).Take(iSize).ToArray
-        If IsBigEndian(img) Then Array.Reverse(bPart)
-        Return bPart
+    ' The property's value as numbers of iSize bytes each, little-endian for BitConverter
+    Private Shared Function Ordered(ByVal img As Image, ByVal oProp As PropertyItem, ByVal iSize As Integer) As Byte()
+        Dim bValue As Byte() = CType(oProp.Value.Clone, Byte())
+        If IsBigEndian(img) Then
+            For iPos As Integer = 0 To bValue.Length - iSize Step iSize
+                Array.Reverse(bValue, iPos, iSize)
+            Next
+        End If
+        Return bValue
     End Function
 
     ' SHORT, LONG or SLONG value; -1 when absent
@@ -55,9 +59,9 @@ Public Class clsEXIFHelper
         Dim oProp As PropertyItem = GetProperty(img, iID)
         If oProp Is Nothing Then Return -1
         Select Case oProp.Type
-            Case 3 : Return BitConverter.ToUInt16(Part(img, oProp, 0, 2), 0)
-            Case 4 : Return BitConverter.ToUInt32(Part(img, oProp, 0, 4), 0)
-            Case 9 : Return BitConverter.ToInt32(Part(img, oProp, 0, 4), 0)
+            Case 3 : Return BitConverter.ToUInt16(Ordered(img, oProp, 2), 0)
+            Case 4 : Return BitConverter.ToUInt32(Ordered(img, oProp, 4), 0)
+            Case 9 : Return BitConverter.ToInt32(Ordered(img, oProp, 4), 0)
             Case 1 : Return oProp.Value(0)
         End Select
         Return -1
@@ -67,10 +71,11 @@ Public Class clsEXIFHelper
     Private Shared Function GetRational(ByVal img As Image, ByVal iID As Integer) As Double
         Dim oProp As PropertyItem = GetProperty(img, iID)
         If oProp Is Nothing OrElse oProp.Value.Length < 8 Then Return -1
-        Dim dDen As Double = BitConverter.ToUInt32(Part(img, oProp, 4, 4), 0)
+        Dim bValue As Byte() = Ordered(img, oProp, 4)
+        Dim dDen As Double = BitConverter.ToUInt32(bValue, 4)
         If dDen = 0 Then Return -1
-        If oProp.Type = 10 Then Return BitConverter.ToInt32(Part(img, oProp, 0, 4), 0) / BitConverter.ToInt32(Part(img, oProp, 4, 4), 0)
-        Return BitConverter.ToUInt32(Part(img, oProp, 0, 4), 0) / dDen
+        If oProp.Type = 10 Then Return BitConverter.ToInt32(bValue, 0) / BitConverter.ToInt32(bValue, 4)
+        Return BitConverter.ToUInt32(bValue, 0) / dDen
     End Function
 
     Private Shared Function FormatNumber(ByVal dValue As Double, ByVal sUnit As String) As String
@@ -156,7 +161,7 @@ Public Class clsEXIFHelper
     Public Shared Function FlashMode(ByVal img As Image) As BitArray
         Dim oProp As PropertyItem = GetProperty(img, &H9209)
         If oProp Is Nothing Then Return Nothing
-        Return New BitArray(Part(img, oProp, 0, 2))
+        Return New BitArray(Ordered(img, oProp, 2))
     End Function
 
     Private Shared Function ValueName(ByVal img As Image, ByVal iID As Integer, ByVal cNames As Dictionary(Of Long, String)) As String
@@ -229,9 +234,10 @@ Public Class clsEXIFHelper
         Try
             Dim oProp As PropertyItem = GetProperty(img, &H5090)
             If oProp Is Nothing OrElse cTable Is Nothing OrElse cTable.Count = 0 Then Return 100
+            Dim bValue As Byte() = Ordered(img, oProp, 2)
             Dim iSum As Integer = 0
-            For iPos As Integer = 0 To oProp.Value.Length - 2 Step 2
-                iSum += BitConverter.ToUInt16(Part(img, oProp, iPos, 2), 0)
+            For iPos As Integer = 0 To bValue.Length - 2 Step 2
+                iSum += BitConverter.ToUInt16(bValue, iPos)
             Next
             Return cTable.OrderBy(Function(kv) Math.Abs(kv.Key - iSum)).First.Value
         Catch ex As Exception
