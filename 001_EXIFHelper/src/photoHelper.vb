@@ -17,6 +17,7 @@ Public Class photoHelper
         Set(ByVal value As String)
             ' The path is kept only if the file exists when it is set; otherwise it becomes "".
             ' The getter never returns Nothing.
+            sHash = ""
             If File.Exists(value) Then
                 sPath = value
             Else
@@ -295,8 +296,8 @@ Public Class photoHelper
     Public ReadOnly Property Hash() As String
         Get
             ' The hash is computed once and cached. An empty result, from a failed read or an
-            ' empty file, is retried on the next access. The cached value is kept if PicturePath
-            ' is reassigned.
+            ' empty file, is retried on the next access. The cached value is cleared when
+            ' PicturePath is reassigned.
             If sHash.Length = 0 AndAlso PicturePath.Length > 0 Then
                 ' The hash covers the file read as text by StreamReader and then re-encoded as
                 ' UTF-8, not its raw bytes.
@@ -321,15 +322,13 @@ Public Class photoHelper
                 Dim dtModified As DateTime = tInfo.LastWriteTime
 
 
-                ' Seconds is the 0 to 59 part of the difference, not its total length; created
-                ' 10:02:00 and modified 10:00:00 gives 0 and takes the Else branch.
-                If dtCreation.Subtract(dtModified).Seconds > 0 Then
+                ' TotalSeconds is the whole length of the difference; created 10:02:00 and
+                ' modified 10:00:00 gives 120 and takes the first branch.
+                If dtCreation.Subtract(dtModified).TotalSeconds > 0 Then
                     FileDate = dtModified
                 Else
                     FileDate = dtCreation 'if someone copied or moved lets use the original creation date as well a likley accurate mod. date
                 End If
-                ' Whichever branch ran above, FileDate always ends up as the creation time.
-                FileDate = tInfo.CreationTime
                 If bGetEXIFInfo Then
                     GetEXIFTags()
                 End If
@@ -405,13 +404,14 @@ Public Class photoHelper
             Dim sContent As String = ""
 
 
-            Dim fS As FileStream = File.Open(sContentPath, FileMode.Open, FileAccess.Read)
-            Dim sR As New StreamReader(fS)
-            sContent = sR.ReadToEnd()
-            sR.Close()
-            sR.Dispose()
-            fS.Close()
-            fS.Dispose()
+            Using fS As FileStream = File.Open(sContentPath, FileMode.Open, FileAccess.Read)
+                Dim sR As New StreamReader(fS)
+                sContent = sR.ReadToEnd()
+                sR.Close()
+                sR.Dispose()
+                fS.Close()
+                fS.Dispose()
+            End Using
 
             Return sContent
         Catch ex As Exception
