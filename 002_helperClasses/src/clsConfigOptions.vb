@@ -41,11 +41,11 @@ Public Class clsConfigOptions
                                             ByVal sPath As String) As Boolean
         Try
             Dim bFormatter As New BinaryFormatter
-            Dim oStream As FileStream
-            oStream = File.Open(sPath, FileMode.Create)
-            oStream.Seek(0, System.IO.SeekOrigin.End)
-            bFormatter.Serialize(oStream, oOptions)
-            oStream.Close()
+            Using oStream As FileStream = File.Open(sPath, FileMode.Create)
+                oStream.Seek(0, System.IO.SeekOrigin.End)
+                bFormatter.Serialize(oStream, oOptions)
+                oStream.Close()
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -61,12 +61,12 @@ Public Class clsConfigOptions
                 Return New clsConfigOptions
             End If
             Dim bFormatter As New BinaryFormatter
-            Dim oStream As FileStream
-            oStream = File.OpenRead(sPath)
-            Dim oOptions As clsConfigOptions = bFormatter. _
-                Deserialize(oStream)
-            oStream.Close()
-            Return oOptions
+            Using oStream As FileStream = File.OpenRead(sPath)
+                Dim oOptions As clsConfigOptions = bFormatter. _
+                    Deserialize(oStream)
+                oStream.Close()
+                Return oOptions
+            End Using
         Catch ex As Exception
             Return New clsConfigOptions
         End Try
