@@ -23,11 +23,11 @@ Public Class clsDeletedPic
                 Return New Dictionary(Of String, clsDeletedPic)
             End If
             Dim bFormatter As New BinaryFormatter
-            Dim oStream As FileStream
-            oStream = File.OpenRead(sPath)
-            Dim oOptions As Dictionary(Of String, clsDeletedPic) = bFormatter.Deserialize(oStream)
-            oStream.Close()
-            Return oOptions
+            Using oStream As FileStream = File.OpenRead(sPath)
+                Dim oOptions As Dictionary(Of String, clsDeletedPic) = bFormatter.Deserialize(oStream)
+                oStream.Close()
+                Return oOptions
+            End Using
         Catch ex As Exception
             Return New Dictionary(Of String, clsDeletedPic)
         End Try
@@ -43,11 +43,11 @@ Public Class clsDeletedPic
             If Not IsNothing(oDeletes) AndAlso Not IsNothing(sPath) _
                 AndAlso sPath.Length > 0 Then
                 Dim bFormatter As New BinaryFormatter
-                Dim oStream As FileStream
-                oStream = File.Open(sPath, FileMode.Create)
-                oStream.Seek(0, System.IO.SeekOrigin.End)
-                bFormatter.Serialize(oStream, oDeletes)
-                oStream.Close()
+                Using oStream As FileStream = File.Open(sPath, FileMode.Create)
+                    oStream.Seek(0, System.IO.SeekOrigin.End)
+                    bFormatter.Serialize(oStream, oDeletes)
+                    oStream.Close()
+                End Using
             End If
             Return True
         Catch ex As Exception
