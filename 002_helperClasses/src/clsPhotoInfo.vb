@@ -538,10 +538,9 @@ Public Class clsFlSrchOptions
             sExt = sExt.Trim.Replace("..", ".")
             ' Leading and trailing dots go, so ".jpg" and "jpg." both end up as "*.jpg".
             sExt = sExt.Trim(".")
-            ' Only input already starting with "*." is lower-cased. "JPG" becomes "*.JPG" but
-            ' "*.JPG" becomes "*.jpg".
+            ' Entries are lower-cased. "JPG" and "*.JPG" both become "*.jpg".
             If sExt.StartsWith("*.") Then Return sExt.Trim.ToLower
-            Return "*." & sExt.Trim
+            Return "*." & sExt.Trim.ToLower
         Catch ex As Exception
             Return ""
         End Try
@@ -550,7 +549,7 @@ Public Class clsFlSrchOptions
         Try
             sNExt = ValidateExt(sNExt)
             ' Reading Extensions first makes sure cExts exists before Add. The Contains check
-            ' is case-sensitive, so "*.JPG" and "*.jpg" can both be present.
+            ' is case-sensitive, but entries are lower-cased first, so case variants match.
             If Not sNExt.Length = 0 And Not Extensions.Contains(sNExt) Then cExts.Add(sNExt)
         Catch ex As Exception
 
