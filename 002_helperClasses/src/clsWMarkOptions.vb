@@ -390,7 +390,9 @@ Public Class clsWMarkOptions
                     .CopyrightMacro = CopyrightMacro
                     .CreateCopyrightNotice = CreateCopyrightNotice
                     .CustomText = CustomText
-                    .fntFont = fntFont
+                    Using fntTemp As Drawing.Font = fntFont
+                        .fntFont = fntTemp
+                    End Using
                     .FontColor = FontColor
                     .GlowColor = GlowColor
                     .GraphicsFilePath = GraphicsFilePath
