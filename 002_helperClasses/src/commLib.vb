@@ -34,6 +34,7 @@ Public Class commLib
             Loop
             ' Collapses the doubled separator when sFolder ends in "\". For example "C:\out\"
             ' gives "C:\out\\img000.jpg", which is returned as "C:\out\img000.jpg".
+            If sTest.StartsWith("\\") Then Return "\" & sTest.Substring(1).Replace("\\", "\")
             Return sTest.Replace("\\", "\")
         Catch ex As Exception
             Throw ex
@@ -91,6 +92,7 @@ Public Class commLib
             md5provider = Nothing
             Return BytesToString(md5Hash).ToLower
         Catch ex As Exception
+            If ioStream IsNot Nothing Then ioStream.Close()
             ioStream = Nothing
             md5provider = Nothing
             Return ""
