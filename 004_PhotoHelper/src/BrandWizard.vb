@@ -306,9 +306,9 @@ Partial Public Class fBrandWizard
 
     Private Sub ContextMenuStrip1_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
         Try
-            ' Chr maps the code through the system ANSI code page. The caption is rebuilt
+            ' ChrW takes the code as a Unicode value. The caption is rebuilt
             ' every time the menu opens.
-            mnuCopyrightChar.Text = "Copyright Symbol - " & Chr(&HA9)
+            mnuCopyrightChar.Text = "Copyright Symbol - " & ChrW(&HA9)
         Catch ex As Exception
             'do nothing
         End Try
@@ -318,7 +318,7 @@ Partial Public Class fBrandWizard
         Try
             ' Replaces all text in the box rather than adding to it. "0000" pads the year to
             ' four digits, e.g. 995 becomes 0995.
-            txCustomText.Text = "Copyright " & Chr(&HA9) & " " & _
+            txCustomText.Text = "Copyright " & ChrW(&HA9) & " " & _
                                 photoHelper.ProcessingInfo.OriginalDate.Year.ToString("0000") & " " & _
                                 photoHelper.ProcessingInfo.OriginalAuthor
         Catch ex As Exception
@@ -329,7 +329,7 @@ Partial Public Class fBrandWizard
     Private Sub mnuCopyrightChar_Click(sender As System.Object, e As System.EventArgs) Handles mnuCopyrightChar.Click
         Try
             ' AppendText always adds at the end of the text, not at the caret.
-            txCustomText.AppendText(Chr(&HA9))
+            txCustomText.AppendText(ChrW(&HA9))
         Catch ex As Exception
             'do nothing
         End Try
