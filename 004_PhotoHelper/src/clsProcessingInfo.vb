@@ -214,6 +214,7 @@ Public Class clsProcessingInfo
                     TitleUseMonth = False
                     TitleUseDay = False
                     strTitle = strTitle.Substring(0, strTitle.LastIndexOf(sDate)).Trim
+                    bDateSet = True
                 End If
                 sDate = OriginalDate.ToString("MMMM") & " " & OriginalDate.Day.ToString & ", " & OriginalDate.Year.ToString("0000")
                 If Not bDateSet AndAlso strTitle.LastIndexOf(sDate) > -1 AndAlso strTitle.LastIndexOf(sDate) = strTitle.Length - sDate.Length Then
@@ -763,6 +764,7 @@ Public Class clsProcessingInfo
             Dim strFormat As New StringFormat
             strFormat.LineAlignment = StringAlignment.Center
             strFormat.Alignment = StringAlignment.Center
+            gr.Dispose()
             bmpTextImage.Dispose()
             ' The 2000x300 bitmap only served to get a Graphics for MeasureString. The final size
             ' adds 0.3 of the text height vertically and 1.3 of it horizontally. Text of 400x100
@@ -806,13 +808,16 @@ Public Class clsProcessingInfo
                 bmpOverlay = New Bitmap(10, 10, Imaging.PixelFormat.Format32bppArgb)
             Else
                 s = System.IO.File.Open(OverlayImagePath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                Using imgLoaded As Image = Image.FromStream(s, False, False)
-                    ' Image.FromStream needs its stream open for the image's lifetime. The pixels
-                    ' are copied into a new Bitmap so the file can be closed.
-                    bmpOverlay = New Bitmap(imgLoaded)
-                End Using
-                s.Close()
-                s.Dispose()
+                Try
+                    Using imgLoaded As Image = Image.FromStream(s, False, False)
+                        ' Image.FromStream needs its stream open for the image's lifetime. The pixels
+                        ' are copied into a new Bitmap so the file can be closed.
+                        bmpOverlay = New Bitmap(imgLoaded)
+                    End Using
+                Finally
+                    s.Close()
+                    s.Dispose()
+                End Try
             End If
             Return bmpOverlay
         Catch ex As Exception
