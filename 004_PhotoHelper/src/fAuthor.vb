@@ -150,6 +150,7 @@ Public Class fAuthor
             GrPath.CloseFigure()
             ' The outline comes from the size at load, so a later resize keeps the old shape.
             Me.Region = New Region(GrPath)
+            GrPath.Dispose()
 
             photoHelper.AdjustFonts(Me)
         Catch ex As Exception
