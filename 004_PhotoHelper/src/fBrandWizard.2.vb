@@ -51,6 +51,7 @@ Partial Public Class fBrandWizard
             ' The region clips both painting and mouse hits to the path. Pixels outside the
             ' rounded top corners are not drawn and do not take clicks.
             Me.Region = New Region(gp)
+            gp.Dispose()
 
             PopulateForm()
         Catch ex As Exception
@@ -69,6 +70,7 @@ Partial Public Class fBrandWizard
                 cmbAuthorFont.Items.Add(font.Name)
                 cmbCTFont.Items.Add(font.Name)
             Next
+            installedFonts.Dispose()
 
             'Sort fonts
             cmbAuthorFont.Sorted = True
