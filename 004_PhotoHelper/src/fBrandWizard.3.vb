@@ -114,11 +114,11 @@ Partial Public Class fBrandWizard
     ''' during the copy.
     ''' </summary>
     Public Sub LoadPreview()
+        Dim fsPreviewBase As System.IO.FileStream = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim g As Graphics
             Dim bitTempPreviewBase As Bitmap
-            Dim fsPreviewBase As System.IO.FileStream
             ' Collapses doubled backslashes that joining the temp path with the file name can
             ' produce.
             Dim pSourceTitledFile As String = helperClasses.commLib.NextFileName(System.IO.Path.GetTempPath, "~PHelp", ".jpg", 0).Replace("\\", "\")
@@ -179,15 +179,18 @@ Partial Public Class fBrandWizard
 
             overlayImage.Dispose()
             g.Dispose()
+            bitTempPreviewBase.Dispose()
 
             fsPreviewBase.Close()
             fsPreviewBase.Dispose()
+            System.IO.File.Delete(pSourceTitledFile)
 
             Me.Cursor = Cursors.Default
         Catch exLoadPrev As Exception
             ' On failure the cursor is restored, the message goes to the status bar, and the
             ' preview falls back to the no-image background.
             Me.Cursor = Cursors.Default
+            If fsPreviewBase IsNot Nothing Then fsPreviewBase.Close()
             sbarExMsg.Text = exLoadPrev.Message
             Try
                 picPreview.BackgroundImage = My.Resources.NoImage
@@ -224,7 +227,10 @@ Partial Public Class fBrandWizard
 
             ClearSelMouseOver()
             ' The wait background is shown and painted before the slow preview work starts.
-            If IsNothing(picPreview.Image) = False Then picPreview.Image = Nothing
+            If IsNothing(picPreview.Image) = False Then
+                picPreview.Image.Dispose()
+                picPreview.Image = Nothing
+            End If
             picPreview.BackgroundImage = My.Resources.WaitBack
             Application.DoEvents()
 
