@@ -494,12 +494,13 @@ Partial Public Class fBrandWizard
     ''' </summary>
     Private Sub lbATGlowColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbATGlowColor.Click
         Try
-            Dim oDlg As New ColorDialog
-            Dim oRes As DialogResult = oDlg.ShowDialog
-            If oRes = DialogResult.OK Then
-                photoHelper.ProcessingInfo.AuthorGlowColor = oDlg.Color
-                SynchTabSelection(lbTabAuthor)
-            End If
+            Using oDlg As New ColorDialog
+                Dim oRes As DialogResult = oDlg.ShowDialog
+                If oRes = DialogResult.OK Then
+                    photoHelper.ProcessingInfo.AuthorGlowColor = oDlg.Color
+                    SynchTabSelection(lbTabAuthor)
+                End If
+            End Using
         Catch ex As Exception
 
         End Try
@@ -584,10 +585,14 @@ Partial Public Class fBrandWizard
     ''' by letter case does not rebuild the font or refresh the preview.
     ''' </summary>
     Private Sub cmbAuthorFont_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAuthorFont.SelectedIndexChanged
-        If cmbAuthorFont.SelectedItem.ToString.ToUpper <> photoHelper.ProcessingInfo.AuthorTitleFont.Name.ToUpper Then
-            SetAuthorFont(0, 0)
-            SynchTabSelection(lbTabAuthor)
-        End If
+        Try
+            If cmbAuthorFont.SelectedIndex > -1 AndAlso cmbAuthorFont.SelectedItem.ToString.ToUpper <> photoHelper.ProcessingInfo.AuthorTitleFont.Name.ToUpper Then
+                SetAuthorFont(0, 0)
+                SynchTabSelection(lbTabAuthor)
+            End If
+        Catch ex As Exception
+            sbarExMsg.Text = ex.Message
+        End Try
     End Sub
 
     Private Sub panDrawAuthor_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles panDrawAuthor.Paint
@@ -641,10 +646,14 @@ Partial Public Class fBrandWizard
     ''' Same case-insensitive check as the author combo, applied to the custom text font.
     ''' </summary>
     Private Sub cmbCTFont_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCTFont.SelectedIndexChanged
-        If cmbCTFont.SelectedItem.ToString.ToUpper <> photoHelper.ProcessingInfo.CustomTextFont.Name.ToUpper Then
-            SetCTFont(0, 0)
-            SynchTabSelection(lbTabCustomText)
-        End If
+        Try
+            If cmbCTFont.SelectedIndex > -1 AndAlso cmbCTFont.SelectedItem.ToString.ToUpper <> photoHelper.ProcessingInfo.CustomTextFont.Name.ToUpper Then
+                SetCTFont(0, 0)
+                SynchTabSelection(lbTabCustomText)
+            End If
+        Catch ex As Exception
+            sbarExMsg.Text = ex.Message
+        End Try
     End Sub
 
     ''' <summary>
@@ -756,20 +765,20 @@ Partial Public Class fBrandWizard
     ''' </summary>
     Private Sub picFullScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picFullScreen.Click
         Try
-            Dim fScr As New fFullScreen
-            Dim oScr As Screen
-            oScr = Screen.FromControl(Me)
-            fScr.Location = oScr.WorkingArea.Location
-            fScr.LoadPic(sBaseSource)
-            ' This runs after LoadPic, so picPhoto holds a clone of the watermarked preview when
-            ' the dialog opens. The clone lets the full-screen form own its own image, separate
-            ' from picPreview.
-            fScr.picPhoto.Image = CType(Me.picPreview.Image.Clone, Image)
-            ' Modal, so the form is disposed only after the user closes it.
-            fScr.ShowDialog()
-            fScr.Dispose()
+            Using fScr As New fFullScreen
+                Dim oScr As Screen
+                oScr = Screen.FromControl(Me)
+                fScr.Location = oScr.WorkingArea.Location
+                fScr.LoadPic(sBaseSource)
+                ' This runs after LoadPic, so picPhoto holds a clone of the watermarked preview when
+                ' the dialog opens. The clone lets the full-screen form own its own image, separate
+                ' from picPreview.
+                fScr.picPhoto.Image = CType(Me.picPreview.Image.Clone, Image)
+                ' Modal, so the form is disposed only after the user closes it.
+                fScr.ShowDialog()
+            End Using
         Catch ex As Exception
-
+            sbarExMsg.Text = ex.Message
         End Try
     End Sub
 
