@@ -146,8 +146,8 @@ Public Class fDateOffsetCalc
 
     Private Sub CalcDataDiff()
         Try
-            If IsNothing(dtEndDate) Then dtEndDate = Now
-            If IsNothing(dtStartDate) Then dtStartDate = dtEndDate
+            If dtEndDate = Date.MinValue Then dtEndDate = Now
+            If dtStartDate = Date.MinValue Then dtStartDate = dtEndDate
 
             ' Camera time is subtracted from real time, so the result is negative when the camera
             ' runs ahead. Days is whole days and the other parts stay within one day: 1 day
