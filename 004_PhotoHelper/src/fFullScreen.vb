@@ -48,9 +48,9 @@ Public Class fFullScreen
 
 				Me.panComposite.Visible = True
 
-				' Clone gives the picture box its own image, so the bitmap and the stream it was
-				' read from can be released next.
-				Me.picPhoto.Image = CType(bmpShow.Clone, Image)
+				' A new bitmap gives the picture box its own copy of the pixels, so the bitmap and
+				' the stream it was read from can be released next.
+				Me.picPhoto.Image = New Bitmap(bmpShow)
 
 				fs.Close()
 				fs.Dispose()
@@ -63,6 +63,8 @@ Public Class fFullScreen
 			Catch ex As Exception
 				If Not IsNothing(bmpShow) Then bmpShow.Dispose()
 				If Not IsNothing(fs) Then fs.Dispose()
+			Finally
+				File.Delete(sNewPath)
 			End Try
 
 		Catch ex As Exception
