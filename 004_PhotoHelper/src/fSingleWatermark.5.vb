@@ -45,16 +45,16 @@ Partial Public Class fSingleWatermark
             fso.Filter = "Graphic Files |*.jpg;*.jpeg;*.png;*.gif;*.bmp;*.tif;*.tiff;*.ico;*.wmf;*.emf|All Files (*.*)|*.*"
             If fso.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Try
-                    Dim f As System.IO.FileStream
-                    f = System.IO.File.Open(fso.FileName, FileMode.Open, FileAccess.Read)
-                    ' The file is decoded only as a test. Any unreadable or non-image file lands
-                    ' in the inner Catch and leaves the stored path unchanged.
-                    Dim tst As Bitmap = CType(Image.FromStream(f, False, False), Bitmap)
-                    ' The test image and the stream are released at once so the file is not held
-                    ' open while the dialog stays up.
-                    tst.Dispose()
-                    f.Close()
-                    f.Dispose()
+                    Using f As System.IO.FileStream = System.IO.File.Open(fso.FileName, FileMode.Open, FileAccess.Read)
+                        ' The file is decoded only as a test. Any unreadable or non-image file lands
+                        ' in the inner Catch and leaves the stored path unchanged.
+                        Dim tst As Image = Image.FromStream(f, False, False)
+                        ' The test image and the stream are released at once so the file is not held
+                        ' open while the dialog stays up.
+                        tst.Dispose()
+                        f.Close()
+                        f.Dispose()
+                    End Using
                     ' The path is stored only after the test decode succeeds.
                     WatermarkOptions.GraphicsFilePath = fso.FileName
                     Call SynchFormToOptions(True)
