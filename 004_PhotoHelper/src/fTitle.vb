@@ -74,6 +74,7 @@ Public Class fTitle
             gpWin.CloseFigure()
 
             Me.Region = New Region(gpWin)
+            gpWin.Dispose()
 
             PopulateFields()
 
@@ -124,8 +125,10 @@ Public Class fTitle
             chFullDate.Checked = g.TitleUseFullDate
             chAddNumber.Checked = g.TitleUsePicNumber
             txTitleBase.Text = g.TitleBase
-            If g.OriginalDescription.Trim.Length = 0 Then g.EnteredDescription = ""
-            txDescription.Text = g.OriginalDescription
+            If Not txDescription.Modified Then
+                If g.OriginalDescription.Trim.Length = 0 Then g.EnteredDescription = ""
+                txDescription.Text = g.OriginalDescription
+            End If
             chAddNumber.Checked = g.TitleUsePicNumber
             If g.TitleUsePicNumber Then
                 ' Shown as the next number after the last one used.
@@ -248,6 +251,8 @@ Public Class fTitle
                 photoHelper.ProcessingInfo.TitleLastPicNumber = CInt(txStartWith.Text.Trim) - 1
                 txTrailer.Text = photoHelper.ProcessingInfo.TitleDateComponent & photoHelper.ProcessingInfo.TitlePicNumber
             End If
+        Catch ex As OverflowException
+            txStartWith.Text = CStr(photoHelper.ProcessingInfo.TitleLastPicNumber + 1)
         Catch ex As Exception
 
         End Try
