@@ -188,12 +188,14 @@ Partial Public Class photoHelper
         Try
             Dim rArea As Rectangle = Screen.PrimaryScreen.WorkingArea
             Dim oDevice As Graphics = Me.CreateGraphics
+            Dim sDpiX As Single = oDevice.DpiX
+            oDevice.Dispose()
             ' Too little height aborts the whole load. The Catch below rethrows this marker
             ' instead of swallowing it.
             If rArea.Height < 720 Then Throw New ApplicationException("225")
             ' Fonts shrink when text scaling is above 100% (e.g. 120 DPI = 125%), when the width
             ' is exactly 800, or when bSmallScreen is set.
-            If oDevice.DpiX > 96 Or rArea.Width = 800 OrElse bSmallScreen Then
+            If sDpiX > 96 Or rArea.Width = 800 OrElse bSmallScreen Then
                 ' These instances only supply type names for exact matching, so subclasses of
                 ' these controls are not resized.
                 Dim oLabel As New Label
@@ -227,10 +229,9 @@ Partial Public Class photoHelper
                         End If
                         If co.Name.ToLower.StartsWith("sbarstri") Then
                             Try
-                                ' The strip's own font drops 1 pt once per item, so a strip with 3
-                                ' items ends up 3 pt smaller.
-                                For Each ctlstrip As Object In CType(co, StatusStrip).Items
-                                    co.Font = New Font(co.Font.Name, co.Font.Size - 1, co.Font.Style)
+                                ' Each item's font drops 1 pt.
+                                For Each ctlstrip As ToolStripItem In CType(co, StatusStrip).Items
+                                    ctlstrip.Font = New Font(ctlstrip.Font.Name, ctlstrip.Font.Size - 1, ctlstrip.Font.Style)
                                 Next
                             Catch ex As Exception
                             End Try
@@ -353,6 +354,7 @@ Partial Public Class photoHelper
                                 If oMsgBox.ShowDialog = vbCancel Then .CancelScan = True
                                 Me.Opacity = 1
                         End Select
+                        oMsgBox.Dispose()
                     Catch ex As Exception
                         iDriveType = DriveType.Unknown
                     End Try
