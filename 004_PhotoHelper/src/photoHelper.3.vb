@@ -438,6 +438,7 @@ Partial Public Class photoHelper
                                                                 ThisList.Font.Size - 1, FontStyle.Bold)
             e.Graphics.DrawString(e.Header.Text, hFont,
                         Brushes.LightSlateGray, e.Bounds, format)
+            hFont.Dispose() : format.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -465,6 +466,7 @@ Partial Public Class photoHelper
                 bounds = e.Bounds
             End If
 
+            Dim fnt As New Font(ThisList.Font.Name, ThisList.Font.Size, FontStyle.Regular)
             ' Selected rows get a vertical slate gradient, and other rows are drawn on white.
             If e.Item.Selected Then
                 Dim clr1 As Color = Color.LightSlateGray
@@ -474,20 +476,19 @@ Partial Public Class photoHelper
                     New LinearGradientBrush(bounds, clr1, clr2,
                     LinearGradientMode.Vertical)
                 e.Graphics.FillRectangle(br, bounds)
-                e.Graphics.DrawString(e.SubItem.Text,
-                            New Font(ThisList.Font.Name, ThisList.Font.Size,
-                            FontStyle.Regular),
+                e.Graphics.DrawString(e.SubItem.Text, fnt,
                             Brushes.PaleTurquoise, bounds)
+                br.Dispose()
             Else
                 Dim clr1 As Color = Color.White
                 Dim br As Brush = New SolidBrush(clr1)
                 e.Graphics.FillRectangle(br, bounds)
-                e.Graphics.DrawString(e.SubItem.Text,
-                            New Font(ThisList.Font.Name, ThisList.Font.Size,
-                            FontStyle.Regular),
+                e.Graphics.DrawString(e.SubItem.Text, fnt,
                             Brushes.DarkSlateGray, bounds)
+                br.Dispose()
 
             End If
+            fnt.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -582,6 +583,7 @@ Partial Public Class photoHelper
             lstFiles.Enabled = True
             sbarExMsg.Text = ex.Message
             Me.Cursor = Cursors.Default
+            If Not IsNothing(bmPhoto) Then bmPhoto.Dispose() : bmPhoto = Nothing
         End Try
 
     End Sub
