@@ -57,6 +57,9 @@ Partial Public Class photoHelper
                                            "This value indicates that the picture and camera rotation match and no adjustments are required.")
                 Case 6
                     Me.lbCameraPosition.Text = "RIGHT - TOP"
+                    Me.ToolTip1.SetToolTip(Me.lbCameraPosition, "RIGHT - TOP" & vbCrLf & vbCrLf & _
+                                                                "Picture has been taken with a camera rotated 90 degrees clockwise" & vbCrLf & _
+                                                                "To display the photograph properly image needs to be rotated 90 degrees clockwise.")
                 Case 8
                     Me.lbCameraPosition.Text = "LEFT - BOTTOM"
                     Me.ToolTip1.SetToolTip(Me.lbCameraPosition, "LEFT - BOTTOM" & vbCrLf & vbCrLf & _
@@ -64,10 +67,9 @@ Partial Public Class photoHelper
                                                                 "To display the photograph propely image needs to be rotate 90 degrees counter clockwise.")
             End Select
 
-            ' These indexed lookups have no Contains guard, so they depend on the tag being
-            ' present in eData.
-            Me.lbCamera.Text = eData(ExifTag.EquipMake).DisplayValue
-            Me.lbModel.Text = eData(ExifTag.EquipModel).DisplayValue
+            ' These lookups show an empty text when the tag is not present in eData.
+            Me.lbCamera.Text = If(eData.Contains(ExifTag.EquipMake), eData(ExifTag.EquipMake).DisplayValue, "")
+            Me.lbModel.Text = If(eData.Contains(ExifTag.EquipModel), eData(ExifTag.EquipModel).DisplayValue, "")
             Me.lbShutter.Text = tExifInfo.ShutterSpeed
             Me.lbAperture.Text = tExifInfo.Aperture
             If tExifInfo.ISO.Length > 0 Then Me.lbISO.Text = "ISO-" & tExifInfo.ISO
@@ -223,6 +225,7 @@ Partial Public Class photoHelper
 
             Catch exc As Exception
                 'something went wrong
+                Me.picPhoto.BackgroundImage = My.Resources.NoImage
                 If Not IsNothing(bmpSized) Then bmpSized.Dispose()
                 ' Close can throw on a half-opened stream; Dispose is still reached.
                 If Not IsNothing(PicStream) Then
@@ -336,6 +339,7 @@ Partial Public Class photoHelper
 
             ' With no tag, no extended info is attached to the picture until the next load.
             Me.picPhoto.Tag = Nothing 'reset tag
+            If Not IsNothing(Me.picPhoto.Image) Then Me.picPhoto.Image.Dispose()
             Me.picPhoto.Image = Nothing
 
         Catch ex As Exception
