@@ -621,8 +621,8 @@ Partial Public Class fBrandWizard
             Me.lbCTToolHelp.Text = "Watermark with Custom Text" & vbCrLf _
                                     & vbCrLf _
                                     & "Please enter the text that you want to be used as a watermark." _
-                                    & "If you want to create a copyright notice using your picture Author and Date Taken (e.g. Copyright " & Chr(169) & " Northwind Imaging - 2012), please right-button click the text area and select 'Copyright Notice' from the menu." _
-                                    & "To enter the copyright symbol " & Chr(169) & " hold down Alt key and type 169 on your keypad or select it from the context menu (right-button click). Use Enter key to create multiple lines of text."
+                                    & "If you want to create a copyright notice using your picture Author and Date Taken (e.g. Copyright " & ChrW(169) & " Northwind Imaging - 2012), please right-button click the text area and select 'Copyright Notice' from the menu." _
+                                    & "To enter the copyright symbol " & ChrW(169) & " hold down Alt key and type 169 on your keypad or select it from the context menu (right-button click). Use Enter key to create multiple lines of text."
         Catch ex As Exception
 
         End Try

@@ -165,8 +165,8 @@ Partial Public Class fSingleWatermark
         Try
             ' The caret position is computed before the Text assignment, which resets it. A caret
             ' at 5 moves to 7, after the symbol and its space.
-            Dim pos As Integer = txCustomText.SelectionStart + (Chr(169) & " ").Length
-            txCustomText.Text = txCustomText.Text.Insert(txCustomText.SelectionStart, Chr(169) & " ")
+            Dim pos As Integer = txCustomText.SelectionStart + (ChrW(169) & " ").Length
+            txCustomText.Text = txCustomText.Text.Insert(txCustomText.SelectionStart, ChrW(169) & " ")
             txCustomText.SelectionStart = pos
         Catch ex As Exception
         End Try
@@ -177,8 +177,8 @@ Partial Public Class fSingleWatermark
             Dim beg As Integer = txCustomText.SelectionStart
             ' The inserted notice has two spaces before the author, unlike the menu label's one.
             ' With a 3-character author, a caret at 0 moves to 11.
-            Dim pos As Integer = beg + (Chr(169) & " " & Now.Year.ToString("0000") & "  " & Me.oSourceExInfo.Author).Length
-            txCustomText.Text = txCustomText.Text.Insert(txCustomText.SelectionStart, Chr(169) & " " & Now.Year.ToString("0000") & "  " & Me.oSourceExInfo.Author)
+            Dim pos As Integer = beg + (ChrW(169) & " " & Now.Year.ToString("0000") & "  " & Me.oSourceExInfo.Author).Length
+            txCustomText.Text = txCustomText.Text.Insert(txCustomText.SelectionStart, ChrW(169) & " " & Now.Year.ToString("0000") & "  " & Me.oSourceExInfo.Author)
             txCustomText.SelectionStart = pos
         Catch ex As Exception
         End Try

@@ -594,8 +594,8 @@ Public Class wmTextWizard
     Private Sub mnuCopyrightMark_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCopyrightMark.Click
         Try
             ' The mark and a space are 2 characters, so the caret ends right after them.
-            Dim newSelStart As Integer = txWMMacro.SelectionStart + (Chr(169) & " ").Length
-            txWMMacro.Text = txWMMacro.Text.Insert(txWMMacro.SelectionStart, Chr(169) & " ")
+            Dim newSelStart As Integer = txWMMacro.SelectionStart + (ChrW(169) & " ").Length
+            txWMMacro.Text = txWMMacro.Text.Insert(txWMMacro.SelectionStart, ChrW(169) & " ")
             txWMMacro.SelectionStart = newSelStart
         Catch ex As Exception
         End Try
@@ -606,8 +606,8 @@ Public Class wmTextWizard
             ' This inserts the mark, a space, the current year padded to four digits, a space and
             ' the author placeholder, which is 11 characters for a four-digit year. No spaces are
             ' added around it, and a selection is not replaced.
-            Dim newSelStart As Integer = txWMMacro.SelectionStart + (Chr(169) & " " & Now.Year.ToString("0000") & " [^A]").Length
-            txWMMacro.Text = txWMMacro.Text.Insert(txWMMacro.SelectionStart, Chr(169) & " " & Now.Year.ToString("0000") & " [^A]")
+            Dim newSelStart As Integer = txWMMacro.SelectionStart + (ChrW(169) & " " & Now.Year.ToString("0000") & " [^A]").Length
+            txWMMacro.Text = txWMMacro.Text.Insert(txWMMacro.SelectionStart, ChrW(169) & " " & Now.Year.ToString("0000") & " [^A]")
             txWMMacro.SelectionStart = newSelStart
         Catch ex As Exception
         End Try
