@@ -36,6 +36,7 @@ Partial Public Class fBrandWizard
                 photoHelper.ProcessingInfo.AuthorFontColor = oColorFontColor.Color
                 SynchTabSelection(lbTabAuthor)
             End If
+            oColorFontColor.Dispose()
 
         Catch ex As Exception
             sbarExMsg.Text = ex.Message

@@ -719,6 +719,7 @@ Partial Public Class fBrandWizard
                 photoHelper.ProcessingInfo.CustomTextFontColor = oDlg.Color
                 SynchTabSelection(lbTabCustomText)
             End If
+            oDlg.Dispose()
         Catch ex As Exception
             sbarExMsg.Text = ex.Message
         End Try
@@ -732,6 +733,7 @@ Partial Public Class fBrandWizard
                 photoHelper.ProcessingInfo.CustomTextGlowColor = oDlg.Color
                 SynchTabSelection(lbTabCustomText)
             End If
+            oDlg.Dispose()
         Catch ex As Exception
             sbarExMsg.Text = ex.Message
         End Try
