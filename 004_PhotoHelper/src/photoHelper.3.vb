@@ -425,9 +425,11 @@ Partial Public Class photoHelper
                         If iItemSortOrder = SortOrder.Ascending Then
                             bmImage = My.Resources.SortAscend
                             e.Graphics.DrawImage(bmImage, rectTri)
+                            bmImage.Dispose()
                         ElseIf iItemSortOrder = SortOrder.Descending Then
                             bmImage = My.Resources.SortDescend
                             e.Graphics.DrawImage(bmImage, rectTri)
+                            bmImage.Dispose()
                         End If
                     End If
                 End If
