@@ -283,7 +283,10 @@ Public Class clsWMarkHelper
                 bmpOverlay = New Bitmap(10, 10, Imaging.PixelFormat.Format32bppArgb)
             Else
                 fs = File.Open(tOptions.GraphicsFilePath, FileMode.Open, FileAccess.Read)
-                bmpOverlay = Image.FromStream(fs, False, False)
+                Using imgLoaded As Image = Image.FromStream(fs, False, False)
+                    ' A metafile (.wmf, .emf) is no Bitmap; its pixels are drawn into a new one.
+                    bmpOverlay = New Bitmap(imgLoaded)
+                End Using
                 fs.Close()
                 fs.Dispose()
             End If
