@@ -62,11 +62,11 @@ Imports System.Runtime.Serialization.Formatters.Binary
     Public Shared Function SerializeBInfo(ByVal sTargetPath As String, ByVal cBICollection As Dictionary(Of String, exifBasicInfo)) As Boolean
         Try
             Dim binFormat As BinaryFormatter = New BinaryFormatter()
-            Dim fs As FileStream
-            fs = File.Open(sTargetPath, FileMode.Create)
-            fs.Seek(0, SeekOrigin.End)
-            binFormat.Serialize(fs, cBICollection)
-            fs.Close()
+            Using fs As FileStream = File.Open(sTargetPath, FileMode.Create)
+                fs.Seek(0, SeekOrigin.End)
+                binFormat.Serialize(fs, cBICollection)
+                fs.Close()
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -80,11 +80,11 @@ Imports System.Runtime.Serialization.Formatters.Binary
             Else
                 Dim binFormat As BinaryFormatter = New BinaryFormatter()
                 Dim cBICollTarget As New Dictionary(Of String, exifBasicInfo)
-                Dim fs As FileStream
-                fs = File.OpenRead(sSourcePath)
+                Using fs As FileStream = File.OpenRead(sSourcePath)
 
-                cBICollTarget = DirectCast(binFormat.Deserialize(fs), Dictionary(Of String, exifBasicInfo))
-                fs.Close()
+                    cBICollTarget = DirectCast(binFormat.Deserialize(fs), Dictionary(Of String, exifBasicInfo))
+                    fs.Close()
+                End Using
                 Return cBICollTarget
             End If
         Catch ex As Exception
