@@ -48,6 +48,9 @@ Public Class SelectedPhotoTests
         Assert.Equal("Normal", Text("lbContrast"))
         Assert.Equal("Auto", Text("lbWhiteBalance"))
         Assert.Equal("Harbour at dusk", Text("lbDescription"))
+        ' The camera position's tool tip follows the next photo
+        SelectRow("bigend.jpg")
+        Assert.StartsWith("RIGHT - TOP", f.ToolTip1.GetToolTip(f.lbCameraPosition))
     End Sub
 
     <Fact> Public Sub ABigEndianPhotosNumbersReadInItsByteOrder()

@@ -19,8 +19,7 @@ Public Class WindowTests
     Private Sub SelectPhoto(ByVal sName As String)
         If f.lstFiles.Items.Count = 0 Then Assert.True(FileListTests.Scan(f, sDir, "Photo Analysis Completed"), f.sbarExMsg.Text)
         f.lstFiles.SelectedItems.Clear()
-        f.lstFiles.Items(Path.Combine(sDir, sName)).Selected = True
-        Assert.True(MainWindow.Pump(Function() f.lbPhotoDimensions.Text.Length > 0 AndAlso f.lstFiles.Enabled))
+        MainWindow.SelectPhoto(f, Path.Combine(sDir, sName))
     End Sub
 
     ''' <summary>Press on the title bar, move the pointer by (30, 20), release, move again.</summary>
@@ -62,7 +61,7 @@ Public Class WindowTests
     ''' <summary>
     ''' Runs a click that opens fFullScreen modally, checks that it shows the photo of size
     ''' sizePhoto in a frame of the photo's shape (3:2 or 2:3) lying inside the window, then clicks
-    ''' it closed.
+    ''' it closed, leaving no temporary copy of the photo behind.
     ''' </summary>
     Private Sub AssertFullScreenShows(ByVal oClick As Action, ByVal sizePhoto As Size)
         Dim sShown As String = ""
@@ -77,12 +76,14 @@ Public Class WindowTests
                                                             rectFrame.Left >= 0 AndAlso rectFrame.Right <= fFull.ClientSize.Width)
                                      MainWindow.Raise(fFull)
                                  End Sub
+        Dim iCopies As Integer = Directory.GetFiles(Path.GetTempPath, "~PHelp*.jpg").Length
         tmrLook.Start()
         oClick()
         tmrLook.Dispose()
         Dim dblShape As Double = If(sizePhoto.Width > sizePhoto.Height, 1.5, 0.67)
         Assert.Equal(String.Format("{0} {1} True", sizePhoto, dblShape), sShown)
         Assert.Empty(Application.OpenForms.OfType(Of fFullScreen))
+        Assert.Equal(iCopies, Directory.GetFiles(Path.GetTempPath, "~PHelp*.jpg").Length)
     End Sub
 
     <Fact> Public Sub FullScreenShowsThePhotoInAFrameOfItsShape_AndAClickClosesIt()
