@@ -7,7 +7,7 @@ Imports Xunit
 
 ''' <summary>
 ''' View all Exif (fExifInfo), edit one entry (fExifEdit) and the Ascii tag writer behind set date /
-''' title / author (issue 4). The dialogs are opened by the main window's own handlers and driven
+''' title / author. The dialogs are opened by the main window's own handlers and driven
 ''' from a timer while they are shown modally.
 ''' </summary>
 Public Class ExifViewEditTests

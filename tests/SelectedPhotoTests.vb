@@ -5,7 +5,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The main window's jobs on one selected photo: its details, rotate right/left, Sync Exif and the
-''' list's orientation column (issue 3; the details read through ExifUtils are issue 4's).
+''' list's orientation column.
 ''' </summary>
 Public Class SelectedPhotoTests
     Implements IDisposable

@@ -182,7 +182,6 @@ Public Class clsProcessingInfo
         'this will also accommodate a folder of all already renamed files
         'it could also result in incorrectly changing a title:
 
-        'Issue 64:
         'Images from cameras which have no date taken information endinginh month and/or year:
         'if such a file exists in a folder, and the new title will be a date, the old parse will get cray
         Try
@@ -257,7 +256,7 @@ Public Class clsProcessingInfo
         Get
 
             If TitleUseYear = False And TitleUseMonth = False And TitleUseDay = False And TitleUseFullDate = False Then
-                'issue 33: account for files with no title information
+                'account for files with no title information
                 Return ""
             End If
             If TitleUseFullDate Then
