@@ -1,6 +1,6 @@
 Imports CommonLibrary
 Imports Microsoft.Win32
-Imports ExifUtils40
+Imports ExifUtils.Exif
 Imports photoBranding
 Partial Public Class fSingleWatermark
     Inherits System.Windows.Forms.Form
