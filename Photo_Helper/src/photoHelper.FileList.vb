@@ -578,13 +578,13 @@ Partial Public Class photoHelper
 
             Application.DoEvents()
             Me.Cursor = Cursors.Default
-            If Not IsNothing(bmPhoto) Then bmPhoto.Dispose() : bmPhoto = Nothing
             lstFiles.Enabled = True
             lstFiles.Focus()
         Catch ex As Exception
             lstFiles.Enabled = True
             sbarExMsg.Text = ex.Message
             Me.Cursor = Cursors.Default
+        Finally
             If Not IsNothing(bmPhoto) Then bmPhoto.Dispose() : bmPhoto = Nothing
         End Try
 
