@@ -129,6 +129,12 @@ Public Class ExifViewEditTests
         Using bmp As New Bitmap(sPresent)
             Assert.Equal("Harbour at dusk", clsEXIFHelper.PictureDescription(bmp))
         End Using
+        ' A taken date in the local format is stored in the Exif format
+        Dim dTaken As New Date(2013, 1, 2, 3, 4, 5)
+        Assert.True(f.SaveEXIFAsciiProperty(sPresent, &H9003, dTaken.ToString))
+        Using bmp As New Bitmap(sPresent)
+            Assert.Equal(dTaken, clsEXIFHelper.PictureTakenDate(bmp))
+        End Using
         ' The working copies it wrote from are closed again
         For Each sFile As String In Directory.GetFiles(Path.GetTempPath, "~PHM*").Except(lstTemp)
             Using New FileStream(sFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None)

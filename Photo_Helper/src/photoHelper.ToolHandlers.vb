@@ -414,11 +414,11 @@ Partial Public Class photoHelper
             tEP.Type = ExifType.Ascii
             Select Case iPropID
                 ' Date tags go through this branch, including the 36867 sent by picDateTaken,
-                ' because 36867 is &H9003. A trimmed value of exactly 19 characters, the EXIF
-                ' "YYYY:MM:DD HH:MM:SS" length, or an empty value is stored as it is. Anything
-                ' else must parse as a date, or the call returns False without touching the file.
+                ' because 36867 is &H9003. A trimmed value in the EXIF "YYYY:MM:DD HH:MM:SS"
+                ' form, or an empty value, is stored as it is. Anything else must parse as a
+                ' date, or the call returns False without touching the file.
                 Case &H132, &H9003, &H9004
-                    If (sPropValue.Trim.Length = 19) OrElse (sPropValue.Trim.Length = 0) Then
+                    If (sPropValue.Trim Like "####:##:## ##:##:##") OrElse (sPropValue.Trim.Length = 0) Then
                         tEP.Value = sPropValue.Trim
                     Else
                         If IsDate(sPropValue) Then
