@@ -139,6 +139,14 @@ Public Class ExifHelperTests
         End Using
     End Sub
 
+    <Fact> Public Sub TheHashTellsApartFilesThatDifferInBytesThatAreNoText()
+        File.WriteAllBytes(Path.Combine(sDir, "a.jpg"), {&H41, &HFE, &H42})
+        File.WriteAllBytes(Path.Combine(sDir, "b.jpg"), {&H41, &HFF, &H42})
+        Dim oA As New photoHelper With {.PicturePath = Path.Combine(sDir, "a.jpg")}
+        Dim oB As New photoHelper With {.PicturePath = Path.Combine(sDir, "b.jpg")}
+        Assert.NotEqual(oA.Hash, oB.Hash)
+    End Sub
+
     <Fact> Public Sub QualityTableMapsLuminanceSumsToQualities()
         Dim cTable As SortedDictionary(Of Integer, Integer) = clsEXIFHelper.JpegQualityTable
         Assert.Equal(50, cTable(3688)) ' the IJG base luminance table

@@ -299,8 +299,8 @@ Public Class photoHelper
             ' empty file, is retried on the next access. The cached value is cleared when
             ' PicturePath is reassigned.
             If sHash.Length = 0 AndAlso PicturePath.Length > 0 Then
-                ' The hash covers the file read as text by StreamReader and then re-encoded as
-                ' UTF-8, not its raw bytes.
+                ' Content reads each byte of the file as one Latin-1 character, so files with
+                ' different bytes give different text and hashes.
                 sHash = HashIt(Content(sPath))
             End If
             Return sHash
@@ -405,7 +405,7 @@ Public Class photoHelper
 
 
             Using fS As FileStream = File.Open(sContentPath, FileMode.Open, FileAccess.Read)
-                Dim sR As New StreamReader(fS)
+                Dim sR As New StreamReader(fS, Encoding.GetEncoding(28591), False)
                 sContent = sR.ReadToEnd()
                 sR.Close()
                 sR.Dispose()
