@@ -71,6 +71,20 @@ Public Class SelectedPhotoTests
         Next
     End Sub
 
+    <Fact> Public Sub AFileThatIsNoPictureShowsWhyAndNoDetails()
+        Dim sOther As String = MainWindow.PhotoFolder("landscape.jpg")
+        File.WriteAllText(Path.Combine(sOther, "broken.jpg"), "not a photo")
+        Try
+            MainWindow.ShowFolder(f, sOther, 2).Items(Path.Combine(sOther, "broken.jpg")).Selected = True
+            Dim sBefore As String = f.sbarExMsg.Text
+            MainWindow.Pump(Function() f.sbarExMsg.Text <> sBefore OrElse Text("lbPhotoDimensions") <> "")
+            Assert.NotEqual(sBefore, f.sbarExMsg.Text)
+            Assert.Equal("", Text("lbPhotoDimensions"))
+        Finally
+            Directory.Delete(sOther, True)
+        End Try
+    End Sub
+
     ''' <summary>The file's size and Exif as a fresh read gives them.</summary>
     Private Shared Sub AssertTurned(ByVal sFile As String, ByVal iWidth As Integer, ByVal iHeight As Integer)
         Using bmp As New Bitmap(sFile)

@@ -346,6 +346,7 @@ Public Class clsExtendedInfo
                 End If
             End If
         Catch ex As Exception
+            Throw ex
         End Try
     End Sub
 
