@@ -139,6 +139,16 @@ Public Class ExifHelperTests
         End Using
     End Sub
 
+    <Fact> Public Sub TheInfoObjectsReadABitmapAndLeaveItToItsOwner_AndAMissingFileIsReported()
+        Using bmp As Bitmap = Photo("landscape.jpg")
+            Assert.Equal("Jane Doe", New clsExtendedInfo(bmp, "").Author)
+            Assert.Equal("Jane Doe", New clsExtendedInfo(bmp, "", Nothing).Author)
+            Assert.Equal("Jane Doe", New exifBasicInfo(bmp).Author)
+            Assert.Equal(640, bmp.Width)
+        End Using
+        Assert.Throws(Of ArgumentException)(Function() New clsExtendedInfo(Path.Combine(sDir, "missing.jpg"), True, Nothing))
+    End Sub
+
     <Fact> Public Sub TheHashTellsApartFilesThatDifferInBytesThatAreNoText()
         File.WriteAllBytes(Path.Combine(sDir, "a.jpg"), {&H41, &HFE, &H42})
         File.WriteAllBytes(Path.Combine(sDir, "b.jpg"), {&H41, &HFF, &H42})

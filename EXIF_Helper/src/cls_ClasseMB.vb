@@ -388,7 +388,6 @@ Public Class clsExtendedInfo
             ShutterSpeed = clsEXIFHelper.ShutterSpeed(bmpOrig)
             Aperture = clsEXIFHelper.Aperture(bmpOrig)
             ISO = clsEXIFHelper.ISO(bmpOrig)
-            bmpOrig.Dispose()
 
         Catch ex As Exception
         End Try
@@ -432,7 +431,6 @@ Public Class clsExtendedInfo
             Aperture = clsEXIFHelper.Aperture(bmpOrig)
             ISO = clsEXIFHelper.ISO(bmpOrig)
             ImageQuality = clsEXIFHelper.GetJPEGQuality(bmpOrig, cQTable)
-            bmpOrig.Dispose()
 
         Catch ex As Exception
         End Try

@@ -338,7 +338,6 @@ Imports System.Runtime.Serialization.Formatters.Binary
             TakenDate = clsEXIFHelper.PictureTakenDate(bmpOrig)
             Author = clsEXIFHelper.Author(bmpOrig)
             ExifOrientation = clsEXIFHelper.Orientation(bmpOrig)
-            bmpOrig.Dispose()
         Catch ex As Exception
         End Try
     End Sub

@@ -539,7 +539,8 @@ Partial Public Class photoHelper
                 Dim iQuality As Integer = oExtInfo.ImageQuality
 
                 If EXIF_Helper.clsEXIFHelper.SaveJpegPhoto(CType(tImage.Clone, Bitmap), sNPath, True, iQuality) Then
-                    Me.LoadPic(sNPath)
+                    Dim bmShown As Bitmap = Me.LoadPic(sNPath)
+                    If Not IsNothing(bmShown) Then bmShown.Dispose()
                 Else
                     ' A failed save clears the view rather than showing a stale image.
                     Call ClearPhoto()

@@ -25,15 +25,14 @@ Public Class clsWMarkHelper
             Else
                 sWorkingPath = sSourcePath
             End If
-            ' This stream stays open until all drawing on oBitmap is finished, because GDI+ may
-            ' read pixel data from it on demand.
+            ' oBitmap is read from the file by its name and holds the file itself; this stream is
+            ' closed after the drawing.
             fs = File.Open(sWorkingPath, FileMode.Open, FileAccess.Read)
 
             ' libgdiplus (Mono) reads the Exif PropertyItems only when the image is loaded from a file.
             oBitmap = System.Drawing.Bitmap.FromFile(fs.Name)
-            ' A clone is passed, so drawing on oBitmap later does not change the image handed over
-            ' here. The original path is passed, not the working copy.
-            tExif = New EXIF_Helper.clsExtendedInfo(oBitmap.Clone, sSourcePath)
+            ' The info only reads oBitmap. The original path is passed, not the working copy.
+            tExif = New EXIF_Helper.clsExtendedInfo(oBitmap, sSourcePath)
             
             iPropertyCount = oBitmap.PropertyIdList.Count
             grphCanvas = Graphics.FromImage(oBitmap)
