@@ -107,7 +107,11 @@ Partial Public Class photoHelper
                     End If
 
                     Dim oFRead As FileStream = File.Open(ProcessingInfo.OverlayImagePath, FileMode.Open, FileAccess.Read)
-                    newPic = System.Drawing.Bitmap.FromStream(oFRead, False, False)
+                    ' Image.FromStream needs its stream open for the image's lifetime. The pixels are
+                    ' copied into a new Bitmap so the file can be closed.
+                    Using imgLoaded As Image = Image.FromStream(oFRead, False, False)
+                        newPic = New Bitmap(imgLoaded)
+                    End Using
                     oFRead.Close()
                     oFRead.Dispose()
             End Select
